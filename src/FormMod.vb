@@ -8,7 +8,7 @@ Partial Public Class FormMod
     ''' Ends with a backslash so names can be appended directly. Paths below are LocalBaseFolder
     ''' plus this plus the mod name. Read once when the form is created.
     ''' </summary>
-    Dim ModMyDirectory As String = frmMain.MsgModDesignerMyModDirectory + "\"
+    Dim ModMyDirectory As String = frmMain.MsgModDesignerMyModDirectory + "/"
     Dim ModName As String
     ''' <summary>
     ''' Collects every dropped path across all drops, in drop order, with ModFileIndex as the
@@ -344,13 +344,13 @@ Partial Public Class FormMod
 
         ' The mod name is used as it stands for the folder and file names, so it must be valid
         ' in a Windows path.
-        If My.Computer.FileSystem.DirectoryExists(frmMain.LocalBaseFolder + ModMyDirectory + ModInfos_Array(0) + "\") = True Then
+        If My.Computer.FileSystem.DirectoryExists(frmMain.LocalBaseFolder + ModMyDirectory + ModInfos_Array(0) + "/") = True Then
             ReadyForWriting = 1
         Else
             ' ModData is created only together with a new mod folder. An existing mod folder
             ' is reused as it is.
-            My.Computer.FileSystem.CreateDirectory(frmMain.LocalBaseFolder + ModMyDirectory + ModInfos_Array(0) + "\")
-            My.Computer.FileSystem.CreateDirectory(frmMain.LocalBaseFolder + ModMyDirectory + ModInfos_Array(0) + "\ModData\")
+            My.Computer.FileSystem.CreateDirectory(frmMain.LocalBaseFolder + ModMyDirectory + ModInfos_Array(0) + "/")
+            My.Computer.FileSystem.CreateDirectory(frmMain.LocalBaseFolder + ModMyDirectory + ModInfos_Array(0) + "/ModData/")
             ReadyForWriting = 1
         End If
 
@@ -360,7 +360,7 @@ Partial Public Class FormMod
         If ReadyForWriting = 1 Then
             ' Overwrites any earlier file of the same name. Name "Foo" and language "EN" give
             ' Foo\Foo_EN_Modinfo.txt under the designer folder.
-            Dim ModConfigWriter As New StreamWriter(frmMain.LocalBaseFolder + ModMyDirectory + ModInfos_Array(0) + "\" + ModInfos_Array(0) + "_" + ModInfos_Array(1) + "_Modinfo.txt")
+            Dim ModConfigWriter As New StreamWriter(frmMain.LocalBaseFolder + ModMyDirectory + ModInfos_Array(0) + "/" + ModInfos_Array(0) + "_" + ModInfos_Array(1) + "_Modinfo.txt")
             ' Keys are written in this fixed order. ModID, ModSize, ModAward, ModDown and
             ' ModRate always get fixed values. ModInfo carries the forum URL and ModText the
             ' description.
@@ -384,7 +384,7 @@ Partial Public Class FormMod
         'Write TextLines By Index
 
         If ReadyForWriting = 2 Then
-            Dim ModInstallerWriter As New StreamWriter(frmMain.LocalBaseFolder + ModMyDirectory + ModInfos_Array(0) + "\" + ModInfos_Array(0) + "_" + ModInfos_Array(1) + "_Modinfo.iss")
+            Dim ModInstallerWriter As New StreamWriter(frmMain.LocalBaseFolder + ModMyDirectory + ModInfos_Array(0) + "/" + ModInfos_Array(0) + "_" + ModInfos_Array(1) + "_Modinfo.iss")
             ModInstallerWriter.WriteLine("[Setup]")
             ModInstallerWriter.WriteLine("Compression=lzma/max")
             ' Name "Foo", version "1.2" and language "EN" give Foo, then
@@ -471,7 +471,7 @@ Partial Public Class FormMod
         If ReadyForWriting = 3 Then
             Dim PicLoad As System.Drawing.Bitmap = My.Resources.ModDesignerIcon
             Dim WriteIcon As FileStream
-            WriteIcon = New FileStream(frmMain.LocalBaseFolder + ModMyDirectory + ModInfos_Array(0) + "\ModDesignerIcon.ico", FileMode.Create)
+            WriteIcon = New FileStream(frmMain.LocalBaseFolder + ModMyDirectory + ModInfos_Array(0) + "/ModDesignerIcon.ico", FileMode.Create)
             Dim imgAsIco As Icon = System.Drawing.Icon.FromHandle(PicLoad.GetHicon)
             imgAsIco.Save(WriteIcon)
             WriteIcon.Flush()
@@ -482,11 +482,11 @@ Partial Public Class FormMod
             Dim iconBitmap As New Bitmap(My.Resources.ModDesignerIcon)
             ' Written in PNG format under an .ico name. The script names only
             ' ModDesignerIcon.ico.
-            iconBitmap.Save(frmMain.LocalBaseFolder + ModMyDirectory + ModInfos_Array(0) + "\ModDesignerIcon2.ico", System.Drawing.Imaging.ImageFormat.Png)
+            iconBitmap.Save(frmMain.LocalBaseFolder + ModMyDirectory + ModInfos_Array(0) + "/ModDesignerIcon2.ico", System.Drawing.Imaging.ImageFormat.Png)
             iconBitmap.Dispose()
             'PhotoLoad
             Dim PicBitmap_Top As New Bitmap(My.Resources.ModDesignerPicTop)
-            PicBitmap_Top.Save(frmMain.LocalBaseFolder + ModMyDirectory + ModInfos_Array(0) + "\ModDesignerPicTop.bmp", System.Drawing.Imaging.ImageFormat.Bmp)
+            PicBitmap_Top.Save(frmMain.LocalBaseFolder + ModMyDirectory + ModInfos_Array(0) + "/ModDesignerPicTop.bmp", System.Drawing.Imaging.ImageFormat.Bmp)
             PicBitmap_Top.Dispose()
             ' Same size as the side picture box and its size note, 176 x 307. Any source image
             ' is stretched to this size without keeping its aspect ratio.
@@ -497,14 +497,14 @@ Partial Public Class FormMod
             PicGraphics_Side.DrawImage(ModDesignerSidePicBox.Image, 0, 0, PicBitmap_Side.Width, PicBitmap_Side.Height)
             PicGraphics_Side.Dispose()
             ' This file name must equal WizardImageFile in the setup script.
-            PicBitmap_Side.Save(frmMain.LocalBaseFolder + ModMyDirectory + ModInfos_Array(0) + "\" + ModInfos_Array(0) + "_" + ModInfos_Array(1) + "_" + "PicSide.bmp", System.Drawing.Imaging.ImageFormat.Bmp)
+            PicBitmap_Side.Save(frmMain.LocalBaseFolder + ModMyDirectory + ModInfos_Array(0) + "/" + ModInfos_Array(0) + "_" + ModInfos_Array(1) + "_" + "PicSide.bmp", System.Drawing.Imaging.ImageFormat.Bmp)
             PicBitmap_Side.Dispose()
             ' The preview is stretched to 128 x 128 the same way.
             Dim PicBitmap_Preview As New Bitmap(128, 128)
             Dim PicGraphics_Preview As Graphics = Graphics.FromImage(PicBitmap_Preview)
             PicGraphics_Preview.DrawImage(ModDesignerPreviewPicBox.Image, 0, 0, PicBitmap_Preview.Width, PicBitmap_Preview.Height)
             PicGraphics_Preview.Dispose()
-            PicBitmap_Preview.Save(frmMain.LocalBaseFolder + ModMyDirectory + ModInfos_Array(0) + "\" + ModInfos_Array(0) + "_" + ModInfos_Array(1) + "_" + "PicPreview00000.png", System.Drawing.Imaging.ImageFormat.Png)
+            PicBitmap_Preview.Save(frmMain.LocalBaseFolder + ModMyDirectory + ModInfos_Array(0) + "/" + ModInfos_Array(0) + "_" + ModInfos_Array(1) + "_" + "PicPreview00000.png", System.Drawing.Imaging.ImageFormat.Png)
             PicBitmap_Preview.Dispose()
             ReadyForWriting = 4
         End If
@@ -518,9 +518,9 @@ Partial Public Class FormMod
             ' all it is Nothing, and both calls fail silently. Only the first path of the last
             ' drop is copied.
             On Error Resume Next
-            My.Computer.FileSystem.CopyDirectory(MyFiles(0), frmMain.LocalBaseFolder + ModMyDirectory + ModInfos_Array(0) + "\ModData\")
+            My.Computer.FileSystem.CopyDirectory(MyFiles(0), frmMain.LocalBaseFolder + ModMyDirectory + ModInfos_Array(0) + "/ModData/")
             On Error Resume Next
-            My.Computer.FileSystem.CopyFile(MyFiles(0), frmMain.LocalBaseFolder + ModMyDirectory + ModInfos_Array(0) + "\ModData\")
+            My.Computer.FileSystem.CopyFile(MyFiles(0), frmMain.LocalBaseFolder + ModMyDirectory + ModInfos_Array(0) + "/ModData/")
             On Error Resume Next
             ReadyForWriting = 5
         End If

@@ -351,7 +351,7 @@ errhandler:
             If My.Computer.FileSystem.FileExists(frmMain.LocalBaseFolder & frmMain.LocalAddonContentFolder & frmMain.NehrimAddonContentTxt) Then
                 Dim AddonContentFileLength As String = System.IO.File.ReadAllBytes(frmMain.LocalBaseFolder & frmMain.LocalAddonContentFolder & frmMain.NehrimAddonContentTxt).Length
                 If AddonContentFileLength >= 1 Then
-                    If My.Computer.FileSystem.DirectoryExists("Data\") Then
+                    If My.Computer.FileSystem.DirectoryExists("Data/") Then
                         Dim SeekAddonContent As System.IO.StreamReader
                         SeekAddonContent = New System.IO.StreamReader(frmMain.LocalBaseFolder & frmMain.LocalAddonContentFolder & frmMain.NehrimAddonContentTxt)
                         Do While Not SeekAddonContent.EndOfStream
@@ -386,7 +386,7 @@ errhandler:
             Dim AddonContentFileLength As String = System.IO.File.ReadAllBytes(frmMain.LocalBaseFolder & frmMain.LocalAddonContentFolder & frmMain.NehrimAddonContentTxt).Length
             If AddonContentFileLength >= 3 Then
                 Do Until ContentsCheckedIndex = AddonContentIndex
-                    If My.Computer.FileSystem.FileExists("Data\" & "NehrimAddonPack_" & AddonContent_Array(ContentsCheckedIndex) & ".bsa") Then
+                    If My.Computer.FileSystem.FileExists("Data/" & "NehrimAddonPack_" & AddonContent_Array(ContentsCheckedIndex) & ".bsa") Then
                         If My.Computer.FileSystem.FileExists(frmMain.LocalBaseFolder & frmMain.LocalAddonContentFolder & frmMain.NehrimAddonName & "_" & AddonContent_Array(ContentsCheckedIndex) & "_" & frmMain.Language & ".exe") = False Then
                             If My.Computer.FileSystem.FileExists(frmMain.LocalBaseFolder & frmMain.LocalAddonContentFolder & AddonContent_Array(ContentsCheckedIndex)) = True Then
                                 My.Computer.FileSystem.DeleteFile(frmMain.LocalBaseFolder & frmMain.LocalAddonContentFolder & AddonContent_Array(ContentsCheckedIndex))
@@ -395,7 +395,7 @@ errhandler:
                         End If
                     End If
 
-                    If My.Computer.FileSystem.FileExists("Data\" & "NehrimAddonPack_" & AddonContent_Array(ContentsCheckedIndex) & ".bsa") = False Then
+                    If My.Computer.FileSystem.FileExists("Data/" & "NehrimAddonPack_" & AddonContent_Array(ContentsCheckedIndex) & ".bsa") = False Then
                         If My.Computer.FileSystem.FileExists(frmMain.LocalBaseFolder & frmMain.LocalAddonContentFolder & frmMain.NehrimAddonName & "_" & AddonContent_Array(ContentsCheckedIndex) & "_" & frmMain.Language & ".exe") = False Then
                             If My.Computer.FileSystem.FileExists(frmMain.LocalBaseFolder & frmMain.LocalAddonContentFolder & AddonContent_Array(ContentsCheckedIndex)) = True Then
                                 My.Computer.FileSystem.DeleteFile(frmMain.LocalBaseFolder & frmMain.LocalAddonContentFolder & AddonContent_Array(ContentsCheckedIndex))
@@ -404,7 +404,7 @@ errhandler:
                         End If
                     End If
 
-                    If My.Computer.FileSystem.FileExists("Data\" & "NehrimAddonPack_" & AddonContent_Array(ContentsCheckedIndex) & ".bsa") Then
+                    If My.Computer.FileSystem.FileExists("Data/" & "NehrimAddonPack_" & AddonContent_Array(ContentsCheckedIndex) & ".bsa") Then
                         ContentsCheckedIndex += 1
                     Else
                         Dim CurrentAddonNumberUpDisplayer As String = ContentsCheckedIndex + 1

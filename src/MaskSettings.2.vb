@@ -29,7 +29,7 @@ Partial Public Class MaskSettings
             ' Personal is the user's Documents folder. For example, C:\Users\Name\Documents
             ' becomes C:\Users\Name\Documents\My Games\Oblivion\ on the next line.
             Me.SettingsPath = Environment.GetFolderPath(Environment.SpecialFolder.Personal)
-            Me.IniPath = SettingsPath & "\My Games\Oblivion\"
+            Me.IniPath = SettingsPath & "/My Games/Oblivion/"
             StandardOblivionFolder = "..\Oblivion\"
             Me.SettingsINIShowDirectory.Text = frmMain.MsgSettingsINIShowDirectory & Me.IniPath
         End If

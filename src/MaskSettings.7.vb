@@ -210,7 +210,7 @@ Partial Public Class MaskSettings
             SavePath = System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
 
             If My.Computer.FileSystem.FileExists(frmMain.LocalSettings & "LocalINI") = False Then
-                IniPath = (SavePath & "\My Games\Oblivion\")
+                IniPath = (SavePath & "/My Games/Oblivion/")
             Else
                 'Must be Local Ini
                 If My.Computer.FileSystem.FileExists(frmMain.LocalSettings & "LocalINI") = True Then
@@ -295,7 +295,7 @@ Partial Public Class MaskSettings
     Private Sub SettingsININehrimDirectoryRadioButton_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles SettingsININehrimDirectoryRadioButton.Click
 
         SettingsPath = System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
-        IniPath = (SettingsPath & "\My Games\Oblivion\")
+        IniPath = (SettingsPath & "/My Games/Oblivion/")
         ' "Oblivion.ini" without a path refers to the current working directory. 5 means a copy
         ' exists in both places and the user is asked before overwriting. -5 means only the
         ' Documents copy exists and it is moved without asking. With no Documents copy nothing
@@ -312,7 +312,7 @@ Partial Public Class MaskSettings
 
     Private Sub SettingsINIStandardDirectoryRadioButton_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles SettingsINIStandardDirectoryRadioButton.Click
         SettingsPath = System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
-        IniPath = (SettingsPath & "\My Games\Oblivion\")
+        IniPath = (SettingsPath & "/My Games/Oblivion/")
         ' This mirrors the other handler. 10 asks before overwriting the Documents copy, and -10
         ' moves the local copy without asking. With no local copy nothing happens.
         If My.Computer.FileSystem.FileExists(IniPath & "Oblivion.ini") = True And My.Computer.FileSystem.FileExists("Oblivion.ini") = True Then
@@ -335,7 +335,7 @@ Partial Public Class MaskSettings
         Dim poop As String
 
         SettingsPath = System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
-        IniPath = (SettingsPath & "\My Games\Oblivion\")
+        IniPath = (SettingsPath & "/My Games/Oblivion/")
 
         If SettingsININehrimDirectoryRadioButton.Checked = True And SettingsINIChangeVar = 5 Then 'Only when Button is Clicked
 

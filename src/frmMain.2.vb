@@ -237,6 +237,7 @@ Partial Public Class frmMain
     Public MsgSettingsINIBackup As String = "Creating backup of the Oblivion.ini."
     Public MsgSettingsININotThere As String = "No Oblivion.ini found. INI file will be created now."
     Public MsgSettingsINICreateNew As String = "New INI file being created."
+    Public MsgSettingsINIReset As String = "All settings will be reset and a new INI file will be created. Continue?"
     '
     ' specific INI Handling
     Public MsgSettingsResSaveWrongFormat As String = "Resolution format is wrong."
@@ -551,19 +552,19 @@ Partial Public Class frmMain
     ' ***************************************
     '
     ' Launcher Data Folder 
-    Public LocalBaseFolder As String = "NehrimLauncherData\"
+    Public LocalBaseFolder As String = "NehrimLauncherData/"
     ' Launcher language Folder 
-    Public LocalLanguageFolder As String = LanguageLC + "\"
+    Public LocalLanguageFolder As String = LanguageLC + "/"
     ' Launcher CL-PIC Folder 
-    Public LocalCLPicFolder As String = "clpics\"
+    Public LocalCLPicFolder As String = "clpics/"
     ' Launcher Mods Folder 
-    Public LocalModFolder As String = "mods\"
+    Public LocalModFolder As String = "mods/"
     ' Launcher Settings Folder 
-    Public LocalSettingsFolder As String = "settings\"
+    Public LocalSettingsFolder As String = "settings/"
     ' Launcher Addoncontent Folder 
-    Public LocalAddonContentFolder As String = "addoncontent\"
+    Public LocalAddonContentFolder As String = "addoncontent/"
     ' Launcher Update Folder 
-    Public LocalUpdateFolder As String = "update\"
+    Public LocalUpdateFolder As String = "update/"
     ' String to the above folder
     Public LocalSettings As String = LocalBaseFolder + LocalLanguageFolder
     ' ***************************************
@@ -681,7 +682,7 @@ Partial Public Class frmMain
     Dim percentLoaded As Integer
     '
     ' Backgroundworker WebClient for Getting Infoll.sur file 
-    Dim myWebClientInfoll As New WebClient
+    Dim WithEvents myWebClientInfoll As New WebClient
     ''' <summary>
     ''' Declared WithEvents so its events can be handled with Handles clauses; myWebClientInfoll
     ''' above is a separate instance without events. A WebClient runs one request at a time, so
@@ -690,7 +691,7 @@ Partial Public Class frmMain
     Dim WithEvents WebClientInfoll As New WebClient
     '
     ' Backgroundworker WebClient Launcher Pictures
-    Dim myWebClientCL As New WebClient
+    Dim WithEvents myWebClientCL As New WebClient
     ''' <summary>
     ''' Same split as for the info file: one plain client and one WithEvents client for the launcher
     ''' pictures.
@@ -720,9 +721,9 @@ Partial Public Class frmMain
     ' ***************************************
     '
     ' Nehrim Data Directory
-    Public ESM_ESP_Path As String = My.Computer.FileSystem.CurrentDirectory + "\Data\"
+    Public ESM_ESP_Path As String = My.Computer.FileSystem.CurrentDirectory + "/Data/"
     ' Plugins text Directory
-    Public Plugins_txt_Path As String = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) + "\Oblivion\Plugins.txt"
+    Public Plugins_txt_Path As String = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData) + "/Oblivion/Plugins.txt"
     ' Global PLugins var
     Public Plugins_txt_Path_Global As String = Plugins_txt_Path
     'Local Plugins var (not working because of launcher path)

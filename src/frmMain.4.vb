@@ -164,7 +164,7 @@ Partial Public Class frmMain
     Private Sub StartUpDirectoryCheck()
 
         Dim dirExists As Boolean
-        dirExists = My.Computer.FileSystem.DirectoryExists("Data\")
+        dirExists = My.Computer.FileSystem.DirectoryExists("Data/")
 
         If dirExists = True Then
 
@@ -217,8 +217,6 @@ Partial Public Class frmMain
         My.Computer.FileSystem.CreateDirectory(LocalBaseFolder & LocalUpdateFolder)
 
     End Sub
-
-    Private WithEvents myWebClientInfoll As WebClient
 
     Sub StartInfollReader()
 
@@ -480,14 +478,14 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private WithEvents myWebClientCL As WebClient
-
     Private Sub DownloadLCPics()
 
         If MaskConnectionMainForm.ConnectionServerCheckBox.Checked = True Then
 
             WorkOnPics = 1
-            BackgroundWorker1.RunWorkerAsync()
+            ' The next picture is asked for while the worker is still busy with the last one (from
+            ' its DoWork or its download's completion), so the work then runs on that thread.
+            If BackgroundWorker1.IsBusy Then BackgroundWorker1_DoWork(BackgroundWorker1, Nothing) Else BackgroundWorker1.RunWorkerAsync()
 
         End If
 

@@ -459,7 +459,7 @@ Partial Public Class frmMain
         If My.Computer.FileSystem.FileExists(LocalSettings & "LocalINI") Then Plugins_txt_Path = Plugins_txt_Path_Local
 
         ' Data is looked up relative to the current directory.
-        If My.Computer.FileSystem.DirectoryExists("Data\") = True Then
+        If My.Computer.FileSystem.DirectoryExists("Data/") = True Then
             ButtonStartNehrim.Visible = False
             ButtonPluginDataAccecpt.Visible = True
             CheckboxSpieldateien.Visible = True
@@ -524,7 +524,7 @@ Partial Public Class frmMain
                 ' appended; b keeps the first count for the check marks.
                 y = b 'Anzahl der Dateinen, um statt b y zu verwenden und x als counter
 
-                ESM_ESP_Path = My.Computer.FileSystem.CurrentDirectory & "\Data\"
+                ESM_ESP_Path = My.Computer.FileSystem.CurrentDirectory & "/Data/"
 
                 ' "*.es*" takes esm and esp files from the top folder of Data only.
                 For Each ESM_ESP_Path In My.Computer.FileSystem.GetFiles(ESM_ESP_Path, FileIO.SearchOption.SearchTopLevelOnly, "*.es*")

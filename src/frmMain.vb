@@ -102,6 +102,12 @@ Partial Public Class frmMain
     Public Server2AvailableState As Byte
     Public Server3AvailableState As Byte
     Public ServerBaseFolder As String
+    ''' <summary>
+    ''' Compared in CountModClicks: below ServerVersionMaskMods the mods panel loads only on its
+    ''' first opening. Both start at 0.
+    ''' </summary>
+    Public ServerVersion As Integer
+    Public ServerVersionMaskMods As Integer
 
 #End Region
 
