@@ -1,0 +1,39 @@
+Imports System.Threading
+Imports NehrimLauncher
+
+''' <summary>
+''' Entry of a child process, for jobs that end the launcher: opens the launcher in the game folder
+''' it is handed and runs a scenario, while another thread answers every message box (with the
+''' answers it is handed, then OK) and writes each text to dialogs.log, until the launcher ends the
+''' process.
+''' </summary>
+Module ChildEntry
+
+    Sub Main(ByVal Args As String())
+        Dim Game As New GameFolder(Args(1), True)
+        Dim Answers As New Queue(Of String)(Args.Skip(2))
+        Dim Answering As New Thread(Sub()
+                                        Do
+                                            Dim Result As DialogResult = If(Answers.Count > 0, [Enum].Parse(GetType(DialogResult), Answers.Dequeue()), DialogResult.OK)
+                                            Answer(Result, 600, Sub(Text) IO.File.AppendAllText(Game.File("dialogs.log"), Text & vbLf))
+                                        Loop
+                                    End Sub)
+        Answering.IsBackground = True
+        Answering.Start()
+        Dim Main As frmMain = Launcher.Open(Game)
+        IO.File.WriteAllText(Game.File("child.ready"), "")
+        Select Case Args(0)
+            Case "update"
+                WaitFor(Function() Main.ButtonUpdate.Enabled, "the update notice", 60)
+                Post(Sub() Main.ButtonUpdate.PerformClick())
+            Case "start"
+                Post(Sub() Main.ButtonStartNehrim.PerformClick())
+            Case "quit"
+                Post(Sub() Main.ButtonExitLauncher.PerformClick())
+            Case "close"
+                Post(Sub() Main.ButtonXClose.PerformClick())
+        End Select
+        Thread.Sleep(Timeout.Infinite)
+    End Sub
+
+End Module
