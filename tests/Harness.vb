@@ -14,7 +14,12 @@ Friend Module Ui
     Public ReadOnly Errors As New List(Of Exception)
 
     Private Sub Start()
-        If Pump IsNot Nothing Then Return
+        SyncLock Errors
+            If Pump Is Nothing Then StartThread()
+        End SyncLock
+    End Sub
+
+    Private Sub StartThread()
         Dim Ready As New ManualResetEvent(False)
         Dim UiThread As New Thread(Sub()
                                        AddHandler Application.ThreadException, Sub(s, e) Errors.Add(e.Exception)

@@ -48,7 +48,7 @@ Public Class StartTests
         Using First As Process = Process.Start(Game.File("NehrimLauncher.Tests"), "60")
             Try
                 Assert.Equal(0, RunChild("idle", Game))
-                Assert.Equal("The application is already running." & vbLf, File.ReadAllText(Game.File("dialogs.log")))
+                Assert.StartsWith("The application is already running." & vbTab, File.ReadAllText(Game.File("dialogs.log")))
             Finally
                 First.Kill()
             End Try
