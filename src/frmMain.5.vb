@@ -137,7 +137,7 @@ Partial Public Class frmMain
 
                 ShowNoteVideo.Visible = 0
                 ShowNoteMod.Visible = 0
-                If Me.MaskMods.ModInfoTextExpand = 1 Then ModAwardPanel.Size = New System.Drawing.Size(196, 13)
+                If Me.MaskModsMainForm.ModInfoTextExpand = 1 Then ModAwardPanel.Size = New System.Drawing.Size(196, 13)
                 MaskModsMainForm.Hide()
                 ModClickCount = CByte(0)
         End Select

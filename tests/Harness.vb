@@ -77,6 +77,11 @@ Friend Module Ui
         Return Application.OpenForms.Cast(Of Form).ToArray().FirstOrDefault(Function(f) f.GetType().Name = "MessageBoxForm")
     End Function
 
+    ''' <summary>Raises a control's event the way Windows Forms does, through its On method.</summary>
+    Sub Raise(ByVal Target As Control, ByVal Name As String, ByVal Args As EventArgs)
+        GetType(Control).GetMethod("On" & Name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Target, {Args})
+    End Sub
+
     Function MessageBoxShown() As Boolean
         Return Run(Function() OpenMessageBox() IsNot Nothing)
     End Function
