@@ -1,0 +1,46 @@
+Imports NehrimLauncher
+
+''' <summary>J9: the videos panel and its player (the Flash player stand-in shows the address it plays).</summary>
+Public Class VideoTests
+
+    <Fact>
+    Public Sub TrailersAndUserVideosPlayInThePlayer()
+        Dim Game As New GameFolder()
+        Dim Main As frmMain = OpenOnline(Game)
+        WaitFor(Function() Main.Vidurl = "http://video.example/v/", "infoll.sur")
+        Dim Videos As MaskVideo = Main.MaskVideoMainForm
+        Run(Sub() Main.ButtonVideos.PerformClick())
+        WaitFor(Function() Videos.UserVideosFoundLabel.Text = "( 12 Videos found)", "yuvi.txt")
+        Dim Codes As String() = File.ReadAllLines(Server.Data & "yuvi.txt").Select(Function(l) l.Split(" "c)(0)).ToArray()
+        Run(Sub()
+                Assert.True(Videos.Visible And Videos.FlashPlayer1.IsPlayerInit)
+                Assert.Equal("http://video.example/v/release01", Videos.FlashPlayer1.MovieLabel.Text)
+                Videos.ButtonTrailer2008.PerformClick()
+                Assert.Equal("http://video.example/v/trailer2008", Videos.FlashPlayer1.MovieLabel.Text)
+                Videos.ButtonUser.PerformClick()
+                Dim Picked As Integer = Array.IndexOf(Codes, Videos.VideoCode.Text)
+                Assert.InRange(Picked, 1, Codes.Length - 1)
+                Assert.Equal("http://video.example/v/" & Codes(Picked), Videos.FlashPlayer1.MovieLabel.Text)
+                Videos.ButtonUserPrevious.PerformClick()
+                Assert.Equal(Codes(Picked - 1), Videos.VideoCode.Text)
+                Videos.ButtonUserNext.PerformClick()
+                Assert.Equal("http://video.example/v/" & Codes(Picked), Videos.FlashPlayer1.MovieLabel.Text)
+                Main.ButtonVideos.PerformClick()
+                Assert.False(Videos.Visible)
+            End Sub)
+        Assert.Equal(File.ReadAllBytes(Server.Data & "yuvi.txt"), File.ReadAllBytes(Game.File("NehrimLauncherData/en/yuvi.txt")))
+    End Sub
+
+    <Fact>
+    Public Sub WithoutTheServerNoUserVideosAreLoaded()
+        Dim Game As New GameFolder()
+        Server.Write("avail.dl3.modteam.exampl.txt", "0")
+        Dim Main As frmMain = OpenOnline(Game)
+        Dim Videos As MaskVideo = Main.MaskVideoMainForm
+        Run(Sub() Main.ButtonVideos.PerformClick())
+        Assert.Equal("(No videos loaded)", Run(Function() Videos.UserVideosFoundLabel.Text))
+        Post(Sub() Videos.ButtonUser.PerformClick())
+        Assert.Equal("User videos cannot be shown as there is no connection to the server.", Answer())
+    End Sub
+
+End Class
