@@ -35,14 +35,25 @@ Friend Module Ui
         Ready.WaitOne()
     End Sub
 
+    ''' <summary>
+    ''' Runs work on the UI thread and waits for it; work that opens a message box fails the test
+    ''' with the box's text (use Post and Answer for that).
+    ''' </summary>
     Function Run(Of T)(ByVal Work As Func(Of T)) As T
         Start()
-        Return CType(Pump.Invoke(Work), T)
+        Dim Pending As IAsyncResult = Pump.BeginInvoke(Work)
+        If Not Pending.AsyncWaitHandle.WaitOne(60000) Then
+            Dim Box As Form = OpenMessageBox()
+            Throw New TimeoutException("The UI thread is held" & If(Box Is Nothing, ".", " by the message box: " & CStr(Box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Box))))
+        End If
+        Return CType(Pump.EndInvoke(Pending), T)
     End Function
 
     Sub Run(ByVal Work As Action)
-        Start()
-        Pump.Invoke(Work)
+        Run(Function()
+                Work()
+                Return True
+            End Function)
     End Sub
 
     ''' <summary>Queues work that may open a message box, without waiting for it.</summary>
