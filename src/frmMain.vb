@@ -104,10 +104,11 @@ Partial Public Class frmMain
     Public ServerBaseFolder As String
     ''' <summary>
     ''' Compared in CountModClicks: below ServerVersionMaskMods the mods panel loads only on its
-    ''' first opening. Both start at 0.
+    ''' first opening. CountModClicks runs its opening case twice per click, and a second load
+    ''' while the first one's preview downloads run leaves the previews unloaded.
     ''' </summary>
     Public ServerVersion As Integer
-    Public ServerVersionMaskMods As Integer
+    Public ServerVersionMaskMods As Integer = 1
 
 #End Region
 

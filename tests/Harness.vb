@@ -46,7 +46,12 @@ Friend Module Ui
             Dim Box As Form = OpenMessageBox()
             Throw New TimeoutException("The UI thread is held" & If(Box Is Nothing, ".", " by the message box: " & CStr(Box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Box))))
         End If
-        Return CType(Pump.EndInvoke(Pending), T)
+        Try
+            Return CType(Pump.EndInvoke(Pending), T)
+        Catch Failure As TargetInvocationException
+            Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(Failure.InnerException).Throw()
+            Throw
+        End Try
     End Function
 
     Sub Run(ByVal Work As Action)
@@ -57,9 +62,14 @@ Friend Module Ui
     End Sub
 
     ''' <summary>Queues work that may open a message box, without waiting for it.</summary>
-    Sub Post(ByVal Work As Action)
+    Function Post(ByVal Work As Action) As IAsyncResult
         Start()
-        Pump.BeginInvoke(Work)
+        Return Pump.BeginInvoke(Work)
+    End Function
+
+    ''' <summary>Waits until posted work has returned, message boxes answered.</summary>
+    Sub Await(ByVal Posted As IAsyncResult)
+        If Not Posted.AsyncWaitHandle.WaitOne(60000) Then Throw New TimeoutException("The posted work did not return.")
     End Sub
 
     Sub WaitFor(ByVal Condition As Func(Of Boolean), ByVal What As String, Optional ByVal Seconds As Integer = 30)
@@ -70,19 +80,32 @@ Friend Module Ui
         Loop
     End Sub
 
-    ''' <summary>Waits for a message box, closes it with Result and returns its text.</summary>
+    ''' <summary>
+    ''' Waits for a message box, closes it with Result and returns its text once the box is gone
+    ''' and the code that opened it goes on.
+    ''' </summary>
     Function Answer(Optional ByVal Result As DialogResult = DialogResult.OK, Optional ByVal Seconds As Integer = 30, Optional ByVal Record As Action(Of String) = Nothing) As String
         Dim Text As String = Nothing
+        Dim Box As Form = Nothing
         WaitFor(Function()
-                    Dim Box As Form = OpenMessageBox()
+                    Box = OpenMessageBox()
                     If Box Is Nothing Then Return False
                     Text = CStr(Box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Box))
                     If Record IsNot Nothing Then Record(Text)
                     Box.DialogResult = Result
+                    ' Mono's dialog loop notices the result only with the next window message.
+                    Box.Invalidate()
                     Return True
                 End Function, "a message box", Seconds)
+        WaitFor(Function() Not Application.OpenForms.Cast(Of Form).Contains(Box), "the message box to close", Seconds)
         Return Text
     End Function
+
+    ''' <summary>Waits for posted work that opens one message box, checks its text and answers it.</summary>
+    Sub Await(ByVal Posted As IAsyncResult, ByVal Message As String, Optional ByVal Result As DialogResult = DialogResult.OK)
+        Assert.Equal(Message, Answer(Result))
+        Await(Posted)
+    End Sub
 
     Function OpenMessageBox() As Form
         Return Application.OpenForms.Cast(Of Form).ToArray().FirstOrDefault(Function(f) f.GetType().Name = "MessageBoxForm")
@@ -90,7 +113,7 @@ Friend Module Ui
 
     ''' <summary>Raises a control's event the way Windows Forms does, through its On method.</summary>
     Sub Raise(ByVal Target As Control, ByVal Name As String, ByVal Args As EventArgs)
-        GetType(Control).GetMethod("On" & Name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Target, {Args})
+        Target.GetType().GetMethod("On" & Name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Target, {Args})
     End Sub
 
     Function MessageBoxShown() As Boolean
@@ -191,6 +214,10 @@ Friend Module Launcher
     Public ReadOnly ChildProgram As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "NehrimLauncher.Tests.exe")
 
     Function Open(ByVal Game As GameFolder) As frmMain
+        ' A message box left open by a failed test is closed first.
+        Do While MessageBoxShown()
+            Answer(DialogResult.Cancel)
+        Loop
         Return Run(Function()
                        Environment.CurrentDirectory = Game.Root
                        With NehrimLauncher.My.MyProject.Forms

@@ -56,8 +56,7 @@ Public Class ModDesignerTests
                 Drop(Designer.ModDesignerModAddButton, Source)
                 Fill(Designer)
             End Sub)
-        Post(Sub() Designer.ModDesignerCreateModButton.PerformClick())
-        Assert.Equal("The mod file was successfully created.", Answer())
+        Await(Post(Sub() Designer.ModDesignerCreateModButton.PerformClick()), "The mod file was successfully created.")
         WaitFor(Function() Designer.ModDesignerFinishPanel.Visible, "the finish panel")
 
         Dim Folder As String = Game.File("NehrimLauncherData/My Mod/Stone Bridges Plus/")
@@ -84,8 +83,7 @@ Public Class ModDesignerTests
         For Filled = 0 To 7
             Dim Skip As Integer = Filled
             Run(Sub() Fill(Designer, Skip))
-            Post(Sub() Designer.ModDesignerCreateModButton.PerformClick())
-            Assert.Equal(Expected(Filled), Answer())
+            Await(Post(Sub() Designer.ModDesignerCreateModButton.PerformClick()), Expected(Filled))
             Assert.Equal(Color.Red, Run(Function() Labels(Skip).ForeColor))
         Next
         Assert.False(Directory.Exists(Game.File("NehrimLauncherData/My Mod/Stone Bridges Plus")))
@@ -98,8 +96,7 @@ Public Class ModDesignerTests
         File.WriteAllText(Folder & "notes.txt", "kept")
         Dim Designer As FormMod = OpenDesigner()
         Run(Sub() Fill(Designer))
-        Post(Sub() Designer.ModDesignerCreateModButton.PerformClick())
-        Assert.Equal("The mod file was successfully created.", Answer())
+        Await(Post(Sub() Designer.ModDesignerCreateModButton.PerformClick()), "The mod file was successfully created.")
         Assert.Equal("kept", File.ReadAllText(Folder & "notes.txt"))
         Assert.True(File.Exists(Folder & "Stone Bridges Plus_EN_Modinfo.txt"))
         Assert.False(Directory.Exists(Folder & "ModData"))

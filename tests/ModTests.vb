@@ -39,6 +39,7 @@ Public Class ModTests
                 Assert.Matches("^Size: [0-9]+ MB$", Mods.ModsModSizeLabel.Text)
             End Sub)
         Assert.Equal(4, Directory.GetFiles(Game.File("NehrimLauncherData/en/mods"), "*.png").Length)
+        Assert.Empty(Errors)
 
         ' The sixth mod, Old Tower, chosen in the list: award, category and add-on program.
         Run(Sub() Mods.ModComboBox.SelectedItem = "Old Tower")
@@ -84,8 +85,7 @@ Public Class ModTests
                 CType(Mods.ParentForm, frmMain).UpdateState = 1
                 Raise(Mods.ModPreview1Over, "MouseMove", New MouseEventArgs(MouseButtons.None, 0, 5, 5, 0))
             End Sub)
-        Post(Sub() Mods.ModsModDownloadButton.PerformClick())
-        Assert.Equal("During update it is not possible to download a mod.", Answer())
+        Await(Post(Sub() Mods.ModsModDownloadButton.PerformClick()), "During update it is not possible to download a mod.")
     End Sub
 
     <Fact>

@@ -39,8 +39,7 @@ Public Class VideoTests
         Dim Videos As MaskVideo = Main.MaskVideoMainForm
         Run(Sub() Main.ButtonVideos.PerformClick())
         Assert.Equal("(No videos loaded)", Run(Function() Videos.UserVideosFoundLabel.Text))
-        Post(Sub() Videos.ButtonUser.PerformClick())
-        Assert.Equal("User videos cannot be shown as there is no connection to the server.", Answer())
+        Await(Post(Sub() Videos.ButtonUser.PerformClick()), "User videos cannot be shown as there is no connection to the server.")
     End Sub
 
 End Class
