@@ -113,7 +113,11 @@ Friend Module Ui
 
     ''' <summary>Raises a control's event the way Windows Forms does, through its On method.</summary>
     Sub Raise(ByVal Target As Control, ByVal Name As String, ByVal Args As EventArgs)
-        Target.GetType().GetMethod("On" & Name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Target, {Args})
+        Try
+            Target.GetType().GetMethod("On" & Name, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {Args.GetType()}, Nothing).Invoke(Target, {Args})
+        Catch Failure As TargetInvocationException
+            Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(Failure.InnerException).Throw()
+        End Try
     End Sub
 
     Function MessageBoxShown() As Boolean
