@@ -685,7 +685,7 @@ Partial Public Class frmMain
     Dim WithEvents myWebClientInfoll As New WebClient
     ''' <summary>
     ''' Declared WithEvents so its events can be handled with Handles clauses; myWebClientInfoll
-    ''' above is a separate instance without events. A WebClient runs one request at a time, so
+    ''' above is a separate instance, the one that downloads. A WebClient runs one request at a time, so
     ''' separate clients let the info file and the pictures download independently of each other.
     ''' </summary>
     Dim WithEvents WebClientInfoll As New WebClient
@@ -693,8 +693,8 @@ Partial Public Class frmMain
     ' Backgroundworker WebClient Launcher Pictures
     Dim WithEvents myWebClientCL As New WebClient
     ''' <summary>
-    ''' Same split as for the info file: one plain client and one WithEvents client for the launcher
-    ''' pictures.
+    ''' Same split as for the info file: two clients for the launcher pictures, myWebClientCL above
+    ''' being the one that downloads.
     ''' </summary>
     Dim WithEvents WebClientCL As New WebClient
     ' Launcher Pictures Counter
