@@ -44,7 +44,7 @@ Friend Module Ui
         Dim Pending As IAsyncResult = Pump.BeginInvoke(Work)
         If Not Pending.AsyncWaitHandle.WaitOne(60000) Then
             Dim Box As Form = OpenMessageBox()
-            Throw New TimeoutException("The UI thread is held" & If(Box Is Nothing, ".", " by the message box: " & CStr(Box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Box))))
+            Throw New TimeoutException("The UI thread is held" & If(Box Is Nothing, ".", " by the message box: " & MessageText(Box)))
         End If
         Try
             Return CType(Pump.EndInvoke(Pending), T)
@@ -90,7 +90,7 @@ Friend Module Ui
         WaitFor(Function()
                     Box = OpenMessageBox()
                     If Box Is Nothing Then Return False
-                    Text = CStr(Box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Box))
+                    Text = MessageText(Box)
                     If Record IsNot Nothing Then Record(Text)
                     Box.DialogResult = Result
                     ' Mono's dialog loop notices the result only with the next window message.
@@ -106,6 +106,11 @@ Friend Module Ui
         Assert.Equal(Message, Answer(Result))
         Await(Posted)
     End Sub
+
+    ''' <summary>The text of Mono's message box form.</summary>
+    Private Function MessageText(ByVal Box As Form) As String
+        Return CStr(Box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Box))
+    End Function
 
     Function OpenMessageBox() As Form
         Return Application.OpenForms.Cast(Of Form).ToArray().FirstOrDefault(Function(f) f.GetType().Name = "MessageBoxForm")
