@@ -625,6 +625,9 @@ Partial Public Class frmMain
 
         On Error Resume Next
 
+        ' The downloaded pictures' completion calls this on a worker thread; the picture changes on the UI thread.
+        If InvokeRequired Then Invoke(New MethodInvoker(AddressOf ChangeContentImage)) : Exit Sub
+
         Select Case ClickCount
 
             Case "1"
