@@ -9,8 +9,13 @@ Imports NehrimLauncher
 ''' </summary>
 Module ChildEntry
 
+    Private Declare Sub ExitNow Lib "libc" Alias "_exit" (ByVal Code As Integer)
+
     Sub Main(ByVal Args As String())
         Dim Game As New GameFolder(Args(1), True)
+        ' End stops the process here: its code is kept, and Mono's finalizers at shutdown, which can
+        ' meet a window's double buffer half built by a paint that End cut short, are skipped.
+        AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() ExitNow(Environment.ExitCode)
         Dim Answers As New Queue(Of String)(Args.Skip(2))
         Dim Answering As New Thread(Sub()
                                         Do
