@@ -215,7 +215,7 @@ Partial Public Class frmMain
 
             'Wird nur noch wiederholt, wenn mehr als 0 Bytes gelesen werden konnten.
             If readBytes = 0 Then
-                UpdateComplete()
+                Invoke(New MethodInvoker(AddressOf UpdateComplete))
                 Exit Do
             End If
 
@@ -236,7 +236,7 @@ Partial Public Class frmMain
                 timer.Start()
             End If
             'Mit Invoke wird die Funktion im GUI-Thread aufgerufen und das GUI aktualisiert.
-            LabelShowPercent.Invoke(New refreshGUIDel(AddressOf refreshGUI))
+            Invoke(New refreshGUIDel(AddressOf refreshGUI))
         Loop While True
         timer.Stop()
         fos.Close()

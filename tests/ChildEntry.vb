@@ -4,8 +4,8 @@ Imports NehrimLauncher
 ''' <summary>
 ''' Entry of a child process, for jobs that end the launcher: opens the launcher in the game folder
 ''' it is handed and runs a scenario, while another thread answers every message box (with the
-''' answers it is handed, then OK) and writes each text to dialogs.log, with the window's title and
-''' LabelShowPercent at that moment, until the launcher ends the process.
+''' answers it is handed, then OK) and writes each text to dialogs.log, with the window's title,
+''' LabelShowPercent at that moment and the thread that shows the box, until the launcher ends the process.
 ''' </summary>
 Module ChildEntry
 
@@ -22,7 +22,7 @@ Module ChildEntry
                                             Dim Result As DialogResult = If(Answers.Count > 0, [Enum].Parse(GetType(DialogResult), Answers.Dequeue()), DialogResult.OK)
                                             Answer(Result, 600, Sub(Text)
                                                                     Dim Window As frmMain = Application.OpenForms.OfType(Of frmMain).FirstOrDefault()
-                                                                    IO.File.AppendAllText(Game.File("dialogs.log"), Text & vbTab & Window?.Text & vbTab & Window?.LabelShowPercent.Text & vbLf)
+                                                                    IO.File.AppendAllText(Game.File("dialogs.log"), Text & vbTab & Window?.Text & vbTab & Window?.LabelShowPercent.Text & vbTab & If(OpenMessageBox().InvokeRequired, "worker thread", "UI thread") & vbLf)
                                                                 End Sub)
                                         Loop
                                     End Sub)

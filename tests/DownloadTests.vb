@@ -9,13 +9,15 @@ Public Class DownloadTests
     Public Sub UpdateIsDownloadedMarkedAndStarted()
         Dim Game As New GameFolder()
         Server.Write("nehrimversion.txt", "1.0.1")
+        Server.Pad("NehrimUpdate_1.0.1_EN.exe", 32)
         Assert.Equal(0, RunChild("update", Game, "Yes"))
-        Assert.Equal(File.ReadAllBytes(Server.Data & "NehrimUpdate_1.0.1_EN.exe"), File.ReadAllBytes(Game.File(Update)))
+        Assert.True(File.ReadAllBytes(Server.Data & "NehrimUpdate_1.0.1_EN.exe").SequenceEqual(File.ReadAllBytes(Game.File(Update))))
         Assert.True(File.Exists(Game.File("NehrimLauncherData/update/UpdateDownloaded")))
         Dim Dialogs As String() = File.ReadAllLines(Game.File("dialogs.log"))
         Assert.StartsWith("A new version of Nehrim v1.0.1 (EN) is available.", Dialogs(0))
         Assert.Equal({"Update was downloaded successfully! Nehrim will be updated now.", "100 % downloaded"}, Dialogs(1).Split(vbTab).Take(2))
         Assert.StartsWith("Downloaded:   ", Dialogs(1).Split(vbTab)(2))
+        Assert.Equal("UI thread", Dialogs(1).Split(vbTab)(3))
         Assert.Contains("NehrimUpdate_1.0.1_EN.exe 4", Game.StandInLog("NehrimUpdate_1.0.1_EN.exe"))
     End Sub
 
@@ -64,8 +66,9 @@ Public Class DownloadTests
     <Fact>
     Public Sub AMissingAddonIsDownloadedMarkedAndStarted()
         Dim Game As New GameFolder(DataFiles:="Oblivion.esm Nehrim.esm NehrimAddonPack_1.bsa")
+        Server.Pad("addoncontent/NehrimAddonPack_2_EN.exe", 32)
         Assert.Equal(0, RunChild("idle", Game))
-        Assert.Equal(File.ReadAllBytes(Server.Data & "addoncontent/NehrimAddonPack_2_EN.exe"), File.ReadAllBytes(Game.File("NehrimLauncherData/addoncontent/NehrimAddonPack_2_EN.exe")))
+        Assert.True(File.ReadAllBytes(Server.Data & "addoncontent/NehrimAddonPack_2_EN.exe").SequenceEqual(File.ReadAllBytes(Game.File("NehrimLauncherData/addoncontent/NehrimAddonPack_2_EN.exe"))))
         Assert.True(File.Exists(Game.File("NehrimLauncherData/addoncontent/2")))
         Assert.Contains("NehrimAddonPack_2_EN.exe 4", Game.StandInLog("NehrimAddonPack_2_EN.exe"))
     End Sub

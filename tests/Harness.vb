@@ -208,6 +208,14 @@ Friend Module Server
         File.WriteAllText(Data & Name, Content)
     End Sub
 
+    ''' <summary>Pads a served installer with zeros to Megabytes, so that its download takes many progress steps.</summary>
+    Sub Pad(ByVal Name As String, ByVal Megabytes As Integer)
+        If Not Saved.ContainsKey(Name) Then Saved(Name) = File.ReadAllBytes(Data & Name)
+        Using Installer As New FileStream(Data & Name, FileMode.Open)
+            Installer.SetLength(Megabytes * 1048576L)
+        End Using
+    End Sub
+
     Sub Restore()
         For Each Entry In Saved
             If Entry.Value Is Nothing Then File.Delete(Data & Entry.Key) Else File.WriteAllBytes(Data & Entry.Key, Entry.Value)
