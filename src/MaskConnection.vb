@@ -76,7 +76,7 @@ errhandler:
                 frmMain.NetState = 1
                 ServerCheck()
             ElseIf My.Computer.Network.IsAvailable = False Then
-                frmMain.UpdateServerStatusLabel.Text = frmMain.MsgUpdateServerStatusLabelNoConnection
+                frmMain.UpdateServerStatusLabel.Text = frmMain.MsgUpdateServerStatusLabelNetInActive
                 frmMain.ServerStatusState.Image = My.Resources.LauncherUpdateStateNoNet
                 frmMain.NetState = False
             End If
@@ -86,7 +86,7 @@ errhandler:
             frmMain.MaskConnectionMainForm.ConnectionButtonServer2.Text = frmMain.MsgConnectionButtonServer2NoConnection
             frmMain.MaskConnectionMainForm.ConnectionButtonServer3.Text = frmMain.MsgConnectionButtonServer3NoConnection
 
-            frmMain.UpdateServerStatusLabel.Text = frmMain.MsgUpdateServerStatusLabelNetInActive
+            frmMain.UpdateServerStatusLabel.Text = frmMain.MsgUpdateServerStatusLabelNoConnection
             frmMain.ServerStatusState.Image = My.Resources.LauncherUpdateStateNoNet
             frmMain.NetState = False
         End If

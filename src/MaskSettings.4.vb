@@ -19,8 +19,8 @@ Partial Public Class MaskSettings
 
             ' Each stored key sits at its 0-based line number, so a found index is also the line
             ' number. A line with no "=" is stored whole, so section headers take up slots too.
-            ' INI_IndexReader must already hold one slot per line, and IniReaderIndex must start
-            ' at 0.
+            ' INI_IndexReader must already hold one slot per line; IniReaderIndex starts at 0.
+            IniReaderIndex = 0
             Do While objReader.EndOfStream = False ' Bis ende von der Datei
                 'Hold Line
                 IniRead = objReader.ReadLine()

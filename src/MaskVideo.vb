@@ -247,7 +247,7 @@ Public Class MaskVideo
 
     Private Sub ButtonUserNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonUserNext.Click
 
-        If ReadNextPrevVidIndex = MaxVideoIndex Then
+        If ReadNextPrevVidIndex = MaxVideoIndex - 1 Then
             ReadNextPrevVidIndex = 0
             VideoChoice()
         Else

@@ -542,6 +542,7 @@ Partial Public Class frmMain
 
                     x = 0
                 Next ESM_ESP_Path
+                CheckboxSpieldateien.Items.Clear()
                 While x < y
                     CheckboxSpieldateien.Items.Add(g(x))
                     ' Only entries read from the plugins file start checked; files found only in

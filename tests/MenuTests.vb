@@ -24,6 +24,9 @@ Public Class MenuTests
         Dim Listed As String() = Entries(Main)
         Assert.Equal({"+Nehrim.esm", "+NehrimExtras.esp"}, Listed.Take(2))
         Assert.Equal({"-Oblivion.esm"}, Listed.Skip(2))
+        ' A second click while the list is open lists each entry once.
+        Run(Sub() Main.ButtonPluginData.PerformClick())
+        Assert.Equal(Listed, Entries(Main))
         Run(Sub()
                 Assert.True(Main.CheckboxSpieldateien.Visible And Main.ButtonPluginDataAccecpt.Visible)
                 Main.CheckboxSpieldateien.SelectedIndex = 2

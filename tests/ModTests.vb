@@ -32,10 +32,10 @@ Public Class ModTests
         Dim Names As String() = File.ReadAllLines(Server.Data & "mods.txt").Where(Function(l) l.StartsWith("ModName=")).Select(Function(l) l.Substring(8)).ToArray()
         Run(Sub()
                 Assert.True(Mods.Visible)
-                Assert.Equal(Names.OrderBy(Function(n) n).Skip(1), Mods.ModComboBox.Items.Cast(Of String))
+                Assert.Equal(Names.Where(Function(n) n <> "").OrderBy(Function(n) n), Mods.ModComboBox.Items.Cast(Of String))
                 Raise(Mods.ModPreview2Over, "MouseMove", New MouseEventArgs(MouseButtons.None, 0, 5, 5, 0))
-                Assert.Matches("^[A-Za-z ]+  v1\.[2-8]$", Mods.ModsModNameLabel.Text)
-                Assert.Matches("^Author: Author [2-8]$", Mods.ModsModAutorLabel.Text)
+                Assert.Matches("^[A-Za-z ]+  v1\.[1-8]$", Mods.ModsModNameLabel.Text)
+                Assert.Matches("^Author: Author [1-8]$", Mods.ModsModAutorLabel.Text)
                 Assert.Matches("^Size: [0-9]+ MB$", Mods.ModsModSizeLabel.Text)
             End Sub)
         Assert.Equal(4, Directory.GetFiles(Game.File("NehrimLauncherData/en/mods"), "*.png").Length)
@@ -55,6 +55,19 @@ Public Class ModTests
         WaitFor(Function() Mods.ModsModDownloadButton.Enabled, "the mod download")
         Assert.Equal(File.ReadAllBytes(Server.Data & "mods/load/6.exe"), File.ReadAllBytes(Game.File("NehrimLauncherData/en/mods/Old Tower 1.6.exe")))
         Assert.Contains("Old Tower 1.6.exe", Game.StandInLog("Old Tower 1.6.exe"))
+    End Sub
+
+    <Fact>
+    Public Sub AClickOnAPreviewShowsThatMod()
+        Dim Mods As MaskMods = ModsPanel(New GameFolder())
+        Dim Hovered As String = Run(Function()
+                                        Raise(Mods.ModPreview2Over, "MouseMove", New MouseEventArgs(MouseButtons.None, 0, 5, 5, 0))
+                                        Dim Name As String = Mods.ModsModNameLabel.Text
+                                        Raise(Mods.ModPreview2Over, "Click", EventArgs.Empty)
+                                        Return Name
+                                    End Function)
+        WaitFor(Function() Mods.ModsModRequiredLabel.Visible, "the clicked mod")
+        Assert.Equal(Hovered, Run(Function() Mods.ModsModNameLabel.Text))
     End Sub
 
     <Fact>

@@ -51,6 +51,7 @@ Public Class ServerTests
                 Panel.ConnectionServerCheckBox.Checked = False
                 Assert.True(File.Exists(Game.File("NehrimLauncherData/en/LauncherOfflineMode")))
                 Assert.Equal("Offline mode", Main.LauncherHeaderOnlineStatus.Text)
+                Assert.Equal("Connection deactivated", Main.UpdateServerStatusLabel.Text)
                 Assert.Equal("Search for servers and updates not active.", Panel.ConnectionServerCheckBox.Text)
                 Assert.Equal("Server 1   -   No connection", Panel.ConnectionButtonServer1.Text)
                 Main.UpdateDetails.PerformClick()
@@ -61,7 +62,7 @@ Public Class ServerTests
         Main = Launcher.Open(Game)
         Threading.Thread.Sleep(2500)
         Assert.False(File.Exists(Game.File("NehrimLauncherData/en/avail.dl1.modteam.exampl.txt")))
-        Assert.Equal("No internet connection", Run(Function() Main.UpdateServerStatusLabel.Text))
+        Assert.Equal("Connection deactivated", Run(Function() Main.UpdateServerStatusLabel.Text))
 
         Run(Sub() Main.MaskConnectionMainForm.ConnectionServerCheckBox.Checked = True)
         Assert.False(File.Exists(Game.File("NehrimLauncherData/en/LauncherOfflineMode")))

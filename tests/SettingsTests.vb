@@ -89,6 +89,17 @@ Public Class SettingsTests
     End Sub
 
     <Fact>
+    Public Sub ReopenedAfterAnEditThePanelShowsTheFilesValues()
+        Dim Original As String = DefaultIni()
+        Dim Settings As MaskSettings = OpenSettings()
+        Dim Main As frmMain = CType(Run(Function() Settings.ParentForm), frmMain)
+        Run(Sub() Main.ButtonSettings.PerformClick())
+        File.WriteAllText(Ini, "; edited" & vbLf & Original.Replace("iSize W=1280", "iSize W=1600").Replace("iSize H=1024", "iSize H=900"))
+        Run(Sub() Main.ButtonSettings.PerformClick())
+        Assert.Equal("1600x900", Run(Function() Settings.ComboBoxResolution.Text))
+    End Sub
+
+    <Fact>
     Public Sub AKeyMissingFromAHandMadeIniIsReported()
         Dim Original As String = DefaultIni()
         File.WriteAllText(Ini, Original.Replace("iScreenShotIndex=0" & vbLf, ""))
@@ -171,10 +182,10 @@ Public Class SettingsTests
     <Fact>
     Public Sub RecreateIniAsksAndNoKeepsIt()
         Dim Original As String = DefaultIni()
-        File.AppendAllText(Ini, "; edited" & vbLf)
+        File.WriteAllText(Ini, "; edited" & vbLf & Original)
         Dim Settings As MaskSettings = OpenSettings()
         Await(Post(Sub() Settings.SettingsINIResetButton.PerformClick()), "All settings will be reset and a new INI file will be created. Continue?", DialogResult.No)
-        Assert.EndsWith("; edited" & vbLf, File.ReadAllText(Ini))
+        Assert.StartsWith("; edited" & vbLf, File.ReadAllText(Ini))
         Dim Reset As IAsyncResult = Post(Sub() Settings.SettingsINIResetButton.PerformClick())
         Answer(DialogResult.Yes)
         Assert.Equal("New INI file being created.", Answer())

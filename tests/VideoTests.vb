@@ -25,6 +25,13 @@ Public Class VideoTests
                 Assert.Equal(Codes(Picked - 1), Videos.VideoCode.Text)
                 Videos.ButtonUserNext.PerformClick()
                 Assert.Equal("http://video.example/v/" & Codes(Picked), Videos.FlashPlayer1.MovieLabel.Text)
+                For Steps = Picked + 1 To Codes.Length - 1
+                    Videos.ButtonUserNext.PerformClick()
+                Next
+                Assert.Equal(Codes.Last, Videos.VideoCode.Text)
+                Videos.ButtonUserNext.PerformClick()
+                Assert.Contains(Videos.VideoCode.Text, Codes)
+                Assert.Equal("http://video.example/v/" & Videos.VideoCode.Text, Videos.FlashPlayer1.MovieLabel.Text)
                 Main.ButtonVideos.PerformClick()
                 Assert.False(Videos.Visible)
             End Sub)
