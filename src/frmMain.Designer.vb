@@ -525,6 +525,8 @@ Partial Class frmMain
         'LCPictureButton
         '
         Me.LCPictureButton.FlatAppearance.BorderSize = 0
+        Me.LCPictureButton.FlatAppearance.MouseDownBackColor = System.Drawing.Color.Transparent
+        Me.LCPictureButton.FlatAppearance.MouseOverBackColor = System.Drawing.Color.Transparent
         Me.LCPictureButton.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.LCPictureButton.Location = New System.Drawing.Point(-1, -1)
         Me.LCPictureButton.Name = "LCPictureButton"

@@ -76,6 +76,8 @@ Public Class ModTests
         Dim Before As String() = Shown(Mods)
         Assert.Equal(4, Before.Distinct().Count())
         Run(Sub()
+                ' The button lies wholly inside the panel, where the user can click it.
+                Assert.True(Mods.ClientRectangle.Contains(Mods.RectangleToClient(Mods.ModNextButton.RectangleToScreen(Mods.ModNextButton.ClientRectangle))))
                 Mods.ModNextButton.PerformClick()
                 Assert.All({Mods.ModPreview1, Mods.ModPreview2, Mods.ModPreview3, Mods.ModPreview4}, Sub(p) Assert.Equal(1, p.Image.Width))
             End Sub)
