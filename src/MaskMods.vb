@@ -134,7 +134,7 @@ Public Class MaskMods
                 ModFileEntryCounter = ModFileEntryCounter + 1
             Loop
             objReaderMapData.Close()
-            ModFileEntryCounter = (ModFileEntryCounter / 12)
+            ModFileEntryCounter = (ModFileEntryCounter \ 12)
             ModRandomizer()
         Else
         End If
@@ -150,9 +150,10 @@ Public Class MaskMods
                 ' The following statement generates random numbers from 1 
                 ' to below the number of entries. However, if an identical
                 ' number is found in the array, a new number is generated, and
-                ' so on until all numbers in the array are unique.
+                ' so on until all numbers in the array are unique, as far as
+                ' there are entries left that the array does not hold yet.
                 myIndex = r.Next(1, ModFileEntryCounter)
-            Loop While Array.IndexOf(myArray, myIndex) > -1
+            Loop While Array.IndexOf(myArray, myIndex) > -1 AndAlso Enumerable.Range(1, ModFileEntryCounter - 1).Except(myArray).Any()
             ' Insert the number in the ith element of the array.
             myArray(i) = myIndex
         Next i
@@ -163,68 +164,69 @@ Public Class MaskMods
         ModArrayIndex = 0
         Dim Mod_IDArray(Indexer), Mod_NameArray(Indexer), Mod_InfoArray(Indexer), Mod_AutorArray(Indexer), Mod_AwardArray(Indexer), Mod_SizeArray(Indexer), Mod_VersArray(Indexer), Mod_TextArray(Indexer), Mod_DownArray(Indexer), Mod_RateArray(Indexer), Mod_AddsArray(Indexer), Mod_RequArray(Indexer) As String 'Namensvergabe
         If My.Computer.FileSystem.FileExists(frmMain.LocalSettings & "mods.txt") Then
-            Dim objReaderMapData As New System.IO.StreamReader(frmMain.LocalSettings & "mods.txt")
-            Dim Mod_idnew, Mod_newname, Mod_info, Mod_autor, Mod_size, Mod_vers, Mod_award, Mod_text, Mod_down, Mod_rate, Mod_adds, Mod_requ As String
-            Do While objReaderMapData.EndOfStream <> True
-                Mod_idnew = objReaderMapData.ReadLine()
-                Mod_idnew = Mod_idnew.Replace("[ModID=", "")
-                Mod_idnew = Mod_idnew.Replace("]", "")
-                Mod_IDArray(ModArrayIndex) = Mod_idnew
+            Using objReaderMapData As New System.IO.StreamReader(frmMain.LocalSettings & "mods.txt")
+                Dim Mod_idnew, Mod_newname, Mod_info, Mod_autor, Mod_size, Mod_vers, Mod_award, Mod_text, Mod_down, Mod_rate, Mod_adds, Mod_requ As String
+                ' Only complete 12-line blocks are read, as many as ModLoadingEntrys counted.
+                Do While objReaderMapData.EndOfStream <> True And ModArrayIndex < ModFileEntryCounter
+                    Mod_idnew = objReaderMapData.ReadLine()
+                    Mod_idnew = Mod_idnew.Replace("[ModID=", "")
+                    Mod_idnew = Mod_idnew.Replace("]", "")
+                    Mod_IDArray(ModArrayIndex) = Mod_idnew
 
-                Mod_newname = objReaderMapData.ReadLine()
-                Mod_newname = Mod_newname.Replace("ModName=", "")
+                    Mod_newname = objReaderMapData.ReadLine()
+                    Mod_newname = Mod_newname.Replace("ModName=", "")
 
-                Mod_NameArray(ModArrayIndex) = Mod_newname
+                    Mod_NameArray(ModArrayIndex) = Mod_newname
 
-                If ModListCreateOnce = 0 Then
-                    Mod_PubNameArray(ModArrayIndex) = Mod_newname
-                    Mod_PubNameArray(ModArrayIndex) = Mod_newname
-                    ModComboBox.Items.Add(Mod_PubNameArray(ModArrayIndex))
+                    If ModListCreateOnce = 0 Then
+                        Mod_PubNameArray(ModArrayIndex) = Mod_newname
+                        Mod_PubNameArray(ModArrayIndex) = Mod_newname
+                        ModComboBox.Items.Add(Mod_PubNameArray(ModArrayIndex))
 
-                End If
+                    End If
 
-                Mod_info = objReaderMapData.ReadLine()
-                Mod_info = Mod_info.Replace("ModInfo=", "")
+                    Mod_info = objReaderMapData.ReadLine()
+                    Mod_info = Mod_info.Replace("ModInfo=", "")
 
-                Mod_InfoArray(ModArrayIndex) = Mod_info
-                Mod_autor = objReaderMapData.ReadLine()
-                Mod_autor = Mod_autor.Replace("ModAutor=", "")
-                Mod_AutorArray(ModArrayIndex) = Mod_autor
+                    Mod_InfoArray(ModArrayIndex) = Mod_info
+                    Mod_autor = objReaderMapData.ReadLine()
+                    Mod_autor = Mod_autor.Replace("ModAutor=", "")
+                    Mod_AutorArray(ModArrayIndex) = Mod_autor
 
-                Mod_size = objReaderMapData.ReadLine()
-                Mod_size = Mod_size.Replace("ModSize=", "")
-                Mod_SizeArray(ModArrayIndex) = Mod_size
+                    Mod_size = objReaderMapData.ReadLine()
+                    Mod_size = Mod_size.Replace("ModSize=", "")
+                    Mod_SizeArray(ModArrayIndex) = Mod_size
 
-                Mod_vers = objReaderMapData.ReadLine()
-                Mod_vers = Mod_vers.Replace("ModVers=", "")
-                Mod_VersArray(ModArrayIndex) = Mod_vers
+                    Mod_vers = objReaderMapData.ReadLine()
+                    Mod_vers = Mod_vers.Replace("ModVers=", "")
+                    Mod_VersArray(ModArrayIndex) = Mod_vers
 
-                Mod_award = objReaderMapData.ReadLine()
-                Mod_award = Mod_award.Replace("ModAward=", "")
-                Mod_AwardArray(ModArrayIndex) = Mod_award
+                    Mod_award = objReaderMapData.ReadLine()
+                    Mod_award = Mod_award.Replace("ModAward=", "")
+                    Mod_AwardArray(ModArrayIndex) = Mod_award
 
-                Mod_text = objReaderMapData.ReadLine()
-                Mod_text = Mod_text.Replace("ModText=", "")
-                Mod_TextArray(ModArrayIndex) = Mod_text
+                    Mod_text = objReaderMapData.ReadLine()
+                    Mod_text = Mod_text.Replace("ModText=", "")
+                    Mod_TextArray(ModArrayIndex) = Mod_text
 
-                Mod_down = objReaderMapData.ReadLine()
-                Mod_down = Mod_down.Replace("ModDown=", "")
-                Mod_DownArray(ModArrayIndex) = Mod_down
+                    Mod_down = objReaderMapData.ReadLine()
+                    Mod_down = Mod_down.Replace("ModDown=", "")
+                    Mod_DownArray(ModArrayIndex) = Mod_down
 
-                Mod_rate = objReaderMapData.ReadLine()
-                Mod_rate = Mod_rate.Replace("ModRate=", "")
-                Mod_RateArray(ModArrayIndex) = Mod_rate
+                    Mod_rate = objReaderMapData.ReadLine()
+                    Mod_rate = Mod_rate.Replace("ModRate=", "")
+                    Mod_RateArray(ModArrayIndex) = Mod_rate
 
-                Mod_adds = objReaderMapData.ReadLine()
-                Mod_adds = Mod_adds.Replace("ModAdds=", "")
-                Mod_AddsArray(ModArrayIndex) = Mod_adds
+                    Mod_adds = objReaderMapData.ReadLine()
+                    Mod_adds = Mod_adds.Replace("ModAdds=", "")
+                    Mod_AddsArray(ModArrayIndex) = Mod_adds
 
-                Mod_requ = objReaderMapData.ReadLine()
-                Mod_requ = Mod_requ.Replace("ModRequ=", "")
-                Mod_RequArray(ModArrayIndex) = Mod_requ
-                ModArrayIndex = ModArrayIndex + 1
-            Loop
-            objReaderMapData.Close()
+                    Mod_requ = objReaderMapData.ReadLine()
+                    Mod_requ = Mod_requ.Replace("ModRequ=", "")
+                    Mod_RequArray(ModArrayIndex) = Mod_requ
+                    ModArrayIndex = ModArrayIndex + 1
+                Loop
+            End Using
             If ModListCreateOnce = 0 Then
                 ModComboBox.Items.RemoveAt(0)
                 ModListCreateOnce = 1
@@ -333,7 +335,7 @@ Public Class MaskMods
             ModPreview1Over.Enabled = True
             ModPreview1.Visible = True
         End If
-        ModPreview1.Image = New Bitmap(frmMain.LocalSettings & "/mods/" & Mod_1AllInfos(0) & ".png")
+        ModPreview1.Image = ModPreviewImage(Mod_1AllInfos(0))
         Downloaded_WebClientPic1 = 1
         WebClientPic3_DownloadFile()
         LookIfNextButtonReady()
@@ -354,7 +356,7 @@ Public Class MaskMods
             ModPreview2Over.Enabled = True
             ModPreview2.Visible = True
         End If
-        ModPreview2.Image = New Bitmap(frmMain.LocalSettings & "/mods/" & Mod_2AllInfos(0) & ".png")
+        ModPreview2.Image = ModPreviewImage(Mod_2AllInfos(0))
         Downloaded_WebClientPic2 = 1
         WebClientPic4_DownloadFile()
         LookIfNextButtonReady()
@@ -375,7 +377,7 @@ Public Class MaskMods
             ModPreview3Over.Enabled = True
             ModPreview3.Visible = True
         End If
-        ModPreview3.Image = New Bitmap(frmMain.LocalSettings & "/mods/" & Mod_3AllInfos(0) & ".png")
+        ModPreview3.Image = ModPreviewImage(Mod_3AllInfos(0))
         Downloaded_WebClientPic3 = 1
         LookIfNextButtonReady()
     End Sub
@@ -395,7 +397,7 @@ Public Class MaskMods
             ModPreview4Over.Enabled = True
             ModPreview4.Visible = True
         End If
-        ModPreview4.Image = New Bitmap(frmMain.LocalSettings & "/mods/" & Mod_4AllInfos(0) & ".png")
+        ModPreview4.Image = ModPreviewImage(Mod_4AllInfos(0))
         Downloaded_WebClientPic4 = 1
         LookIfNextButtonReady()
     End Sub
@@ -413,13 +415,13 @@ Public Class MaskMods
             ModPreview1Over.Enabled = True
             ModPreview1.Visible = True
         End If
-        ModPreview1.Image = New Bitmap(frmMain.LocalSettings & "/mods/" & Mod_1AllInfos(0) & ".png")
+        ModPreview1.Image = ModPreviewImage(Mod_1AllInfos(0))
         Downloaded_WebClientPic1 = 1
 
 
-        ModPreview2.Image = New Bitmap(frmMain.LocalSettings & "/mods/" & Mod_2AllInfos(0) & ".png")
-        ModPreview3.Image = New Bitmap(frmMain.LocalSettings & "/mods/" & Mod_3AllInfos(0) & ".png")
-        ModPreview4.Image = New Bitmap(frmMain.LocalSettings & "/mods/" & Mod_4AllInfos(0) & ".png")
+        ModPreview2.Image = ModPreviewImage(Mod_2AllInfos(0))
+        ModPreview3.Image = ModPreviewImage(Mod_3AllInfos(0))
+        ModPreview4.Image = ModPreviewImage(Mod_4AllInfos(0))
 
         ModsModNameLabel.Text = Mod_1AllInfos(1) & frmMain.MsgModsModVersion & Mod_1AllInfos(5)
         ModsModNameLabel.Links(0).LinkData = Mod_1AllInfos(2)
@@ -457,6 +459,21 @@ Public Class MaskMods
         Downloaded_WebClientPic1 = 0
         ModMaskLinksPanelSelect()
     End Sub
+
+    ''' <summary>
+    ''' A mod's preview image as downloaded to the mods folder, copied so that the file stays free
+    ''' for the next download; Nothing where the download left no image, as for an image missing on
+    ''' the server.
+    ''' </summary>
+    Private Function ModPreviewImage(ByVal ModID As String) As Image
+        Try
+            Using Downloaded As New Bitmap(frmMain.LocalSettings & "/mods/" & ModID & ".png")
+                Return New Bitmap(Downloaded)
+            End Using
+        Catch ex As Exception
+            Return Nothing
+        End Try
+    End Function
 
     Private Sub LookIfNextButtonReady()
         If Downloaded_WebClientPic1 = 1 And Downloaded_WebClientPic2 = 1 Then
@@ -956,7 +973,12 @@ Public Class MaskMods
         End If
     End Sub
     Private Sub WebClient2_DownloadFileCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs) Handles WebClient2.DownloadFileCompleted
-        System.Diagnostics.Process.Start(ModFileOpenPath)
+        ' Only a completed download is started; a failed one left no whole program to run.
+        If e.Error Is Nothing And Not e.Cancelled Then
+            System.Diagnostics.Process.Start(ModFileOpenPath)
+        ElseIf e.Error IsNot Nothing Then
+            MessageBox.Show(e.Error.Message)
+        End If
 
         ModsModDownloadButton.Text = frmMain.MsgModsModDownloadButton
         frmMain.ModAwardPanel.Size = New Size(196, 13)

@@ -3,14 +3,19 @@ Imports NehrimLauncher
 ''' <summary>J7: the mods panel, fed by the server stand-in's mods.txt.</summary>
 Public Class ModTests
 
-    Private Shared Function ModsPanel(ByVal Game As GameFolder) As MaskMods
+    Private Shared Function ModsPanel(ByVal Game As GameFolder, Optional ByVal Loaded As Func(Of MaskMods, Boolean) = Nothing) As MaskMods
         Dim Main As frmMain = OpenOnline(Game)
         Run(Sub()
                 Main.ButtonMods.PerformClick()
                 Raise(Main.MaskModsMainForm.ModNote, "MouseClick", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
             End Sub)
-        WaitFor(Function() PreviewsLoaded(Main.MaskModsMainForm), "the four preview images")
+        WaitFor(Function() If(Loaded Is Nothing, PreviewsLoaded(Main.MaskModsMainForm), Loaded(Main.MaskModsMainForm)), "the four preview images")
         Return Main.MaskModsMainForm
+    End Function
+
+    ''' <summary>The list is read and every preview shows its image, or none where the server has none.</summary>
+    Private Shared Function PreviewsDone(ByVal Mods As MaskMods) As Boolean
+        Return Mods.ModComboBox.Items.Count > 0 AndAlso Mods.ModNextButton.Enabled AndAlso {Mods.ModPreview1, Mods.ModPreview2, Mods.ModPreview3, Mods.ModPreview4}.All(Function(p) p.Image Is Nothing OrElse p.Image.Width = 16)
     End Function
 
     Private Shared Function PreviewsLoaded(ByVal Mods As MaskMods) As Boolean
@@ -101,6 +106,36 @@ Public Class ModTests
                 Raise(Mods.ModPreview1Over, "MouseMove", New MouseEventArgs(MouseButtons.None, 0, 5, 5, 0))
             End Sub)
         Await(Post(Sub() Mods.ModsModDownloadButton.PerformClick()), "During update it is not possible to download a mod.")
+    End Sub
+
+    <Fact>
+    Public Sub AShortListWithATrailingLineAndAModMissingOnTheServerStillWorks()
+        ' Two mods of the stand-in and Lost Tower, whose picture and program the server lacks; a
+        ' blank line ends the file. Three mods fill four previews, one twice.
+        Dim Game As New GameFolder()
+        Dim Blocks As String() = File.ReadAllLines(Server.Data & "mods.txt").Take(36).ToArray()
+        Server.Write("mods.txt", String.Join(vbLf, Blocks.Concat(Blocks.Skip(12).Take(12).Select(Function(l) l.Replace("[ModID=1]", "[ModID=9]").Replace("Ancient Roads", "Lost Tower")))) & vbLf & vbLf)
+        Dim Mods As MaskMods = ModsPanel(Game, AddressOf PreviewsDone)
+        Dim Previews As PictureBox() = {Mods.ModPreview1, Mods.ModPreview2, Mods.ModPreview3, Mods.ModPreview4}
+        Run(Sub()
+                Assert.Equal({"Ancient Roads", "Better Inventory", "Lost Tower"}, Mods.ModComboBox.Items.Cast(Of String))
+                Assert.Contains(Previews, Function(p) p.Image Is Nothing)
+                Assert.Contains(Previews, Function(p) p.Image IsNot Nothing AndAlso p.Image.Width = 16)
+                Mods.ModNextButton.PerformClick()
+            End Sub)
+        WaitFor(Function() PreviewsDone(Mods), "the previews after Next")
+
+        Run(Sub() Mods.ModComboBox.SelectedItem = "Lost Tower")
+        WaitFor(Function() Mods.ModsModRequiredLabel.Visible, "the chosen mod")
+        Dim Download As IAsyncResult = Post(Sub()
+                                                 Raise(Mods.ModPreview1Over, "MouseMove", New MouseEventArgs(MouseButtons.None, 0, 5, 5, 0))
+                                                 Mods.ModsModDownloadButton.PerformClick()
+                                             End Sub)
+        Assert.Contains("404", Answer())
+        Await(Download)
+        Assert.Empty(Errors)
+        Assert.True(Run(Function() Mods.ModsModDownloadButton.Enabled))
+        Assert.False(File.Exists(Game.File("GameStandIn.log")))
     End Sub
 
     <Fact>
