@@ -190,6 +190,7 @@ Partial Public Class FormMod
 
     Private Sub ModDesignerMaskPreviewButton_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles ModDesignerMaskPreviewButton.MouseEnter
         ModDesignerMaskPreviewButton.Image = My.Resources.ModDesignerSideMaskBack01Over
+        ModDesignerModPreviewNoteButton.Visible = True
     End Sub
 
     Private Sub ModDesignerMaskPreviewButton_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles ModDesignerMaskPreviewButton.MouseLeave
@@ -425,7 +426,7 @@ Partial Public Class FormMod
             ModInstallerWriter.WriteLine("")
             ModInstallerWriter.WriteLine("[LangOptions]")
             ModInstallerWriter.WriteLine("LanguageName=Deutsch")
-            ModInstallerWriter.WriteLine("LanguageID=$0409")
+            ModInstallerWriter.WriteLine("LanguageID=$0407")
             ModInstallerWriter.WriteLine("LanguageCodePage=0")
             ModInstallerWriter.WriteLine("DialogFontName=")
             ModInstallerWriter.WriteLine("DialogFontSize=8")
@@ -460,7 +461,8 @@ Partial Public Class FormMod
             ModInstallerWriter.WriteLine("#define ISSI_WizardSmallBitmapImage_x 133")
             ModInstallerWriter.WriteLine("")
             ModInstallerWriter.WriteLine("")
-            ModInstallerWriter.WriteLine("#define ISSI_IncludePath ""F:\Programme\Inno Setup 5\ISSI""")
+            ' ISSI lies in the setup compiler's own folder, wherever that is installed.
+            ModInstallerWriter.WriteLine("#define ISSI_IncludePath CompilerPath+""ISSI""")
             ModInstallerWriter.WriteLine("#include ISSI_IncludePath+""\_issi.isi""")
 
 
@@ -512,17 +514,19 @@ Partial Public Class FormMod
 
         If ReadyForWriting = 4 Then
 
-            ' On Error Resume Next stays in effect until this Sub ends, so a failure in either
-            ' copy or in the finish steps below is skipped without notice. Both copies run on
-            ' MyFiles(0) without checking whether it is a folder or a file. With no drop at
-            ' all it is Nothing, and both calls fail silently. Only the first path of the last
-            ' drop is copied.
+            ' Every path of every drop (SaveFiles) is copied into ModData: a folder with its
+            ' contents, a file under its own name, each replacing an earlier copy. On Error
+            ' Resume Next stays in effect until this Sub ends, so a failed finish step below is
+            ' skipped; a failed copy shows its error instead of the success message.
             On Error Resume Next
-            My.Computer.FileSystem.CopyDirectory(MyFiles(0), frmMain.LocalBaseFolder + ModMyDirectory + ModInfos_Array(0) + "/ModData/")
-            On Error Resume Next
-            My.Computer.FileSystem.CopyFile(MyFiles(0), frmMain.LocalBaseFolder + ModMyDirectory + ModInfos_Array(0) + "/ModData/")
-            On Error Resume Next
-            ReadyForWriting = 5
+            For DroppedIndex As Integer = 0 To ModFileIndex - 1
+                If My.Computer.FileSystem.DirectoryExists(SaveFiles(DroppedIndex)) Then
+                    My.Computer.FileSystem.CopyDirectory(SaveFiles(DroppedIndex), frmMain.LocalBaseFolder + ModMyDirectory + ModInfos_Array(0) + "/ModData/", True)
+                Else
+                    My.Computer.FileSystem.CopyFile(SaveFiles(DroppedIndex), frmMain.LocalBaseFolder + ModMyDirectory + ModInfos_Array(0) + "/ModData/" + Path.GetFileName(SaveFiles(DroppedIndex)), True)
+                End If
+            Next
+            If Err.Number = 0 Then ReadyForWriting = 5 Else MessageBox.Show(Err.Description)
         End If
         If ReadyForWriting = 5 Then
             MessageBox.Show(frmMain.MsgModDesignerModCreated)

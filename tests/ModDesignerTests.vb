@@ -48,12 +48,15 @@ Public Class ModDesignerTests
         Dim Source As String = Game.File("MyBridges")
         Directory.CreateDirectory(Source & "/Data")
         File.WriteAllText(Source & "/Data/Bridges.esp", "esp")
+        File.WriteAllText(Game.File("Readme.txt"), "read me")
+        File.WriteAllText(Game.File("Bridges.ini"), "ini")
         Dim Designer As FormMod = OpenDesigner()
         Run(Sub()
                 Drop(Designer.ModDesignerSideMaskButton, Picture("side.png", 50, 80))
                 Drop(Designer.ModDesignerMaskPreviewButton, Picture("preview.png", 40, 40))
                 Raise(Designer.ModDesignerModAddButton, "MouseMove", New MouseEventArgs(MouseButtons.None, 0, 5, 5, 0))
                 Drop(Designer.ModDesignerModAddButton, Source)
+                Drop(Designer.ModDesignerModAddButton, Game.File("Readme.txt"), Game.File("Bridges.ini"))
                 Fill(Designer)
             End Sub)
         Await(Post(Sub() Designer.ModDesignerCreateModButton.PerformClick()), "The mod file was successfully created.")
@@ -63,6 +66,8 @@ Public Class ModDesignerTests
         Assert.Equal({"[ModID=00000]", "ModName=Stone Bridges Plus", "ModInfo=http://www.modteam.example/forum/bridges", "ModAutor=Mira", "ModSize=0", "ModVers=1.0",
                       "ModAward=0", "ModText=More stone bridges.", "ModDown=0", "ModRate=0", "ModAdds=Landscape", "ModRequ=0"}, File.ReadAllLines(Folder & "Stone Bridges Plus_EN_Modinfo.txt"))
         Assert.Contains("Stone Bridges Plus_EN_PicSide.bmp", File.ReadAllText(Folder & "Stone Bridges Plus_EN_Modinfo.iss"))
+        ' The script compiles wherever the setup compiler is installed.
+        Assert.DoesNotMatch("[A-Z]:\\", File.ReadAllText(Folder & "Stone Bridges Plus_EN_Modinfo.iss"))
         For Each Name In {"ModDesignerIcon.ico", "ModDesignerIcon2.ico", "ModDesignerPicTop.bmp"}
             Assert.True(New FileInfo(Folder & Name).Length > 0, Name)
         Next
@@ -70,7 +75,27 @@ Public Class ModDesignerTests
             Assert.Equal(New Size(176, 307), Side.Size)
             Assert.Equal(New Size(128, 128), Preview.Size)
         End Using
+        ' Every path of both drops is in the package.
         Assert.Equal("esp", File.ReadAllText(Folder & "ModData/Data/Bridges.esp"))
+        Assert.Equal("read me", File.ReadAllText(Folder & "ModData/Readme.txt"))
+        Assert.Equal("ini", File.ReadAllText(Folder & "ModData/Bridges.ini"))
+    End Sub
+
+    <Fact>
+    Public Sub AFailedCopyOfTheDroppedDataIsShownInsteadOfSuccess()
+        File.WriteAllText(Game.File("Readme.txt"), "read me")
+        Dim Designer As FormMod = OpenDesigner()
+        Run(Sub()
+                Raise(Designer.ModDesignerModAddButton, "MouseMove", New MouseEventArgs(MouseButtons.None, 0, 5, 5, 0))
+                Drop(Designer.ModDesignerModAddButton, Game.File("Readme.txt"))
+                Fill(Designer)
+            End Sub)
+        ' The file goes away between the drop and the creation.
+        File.Delete(Game.File("Readme.txt"))
+        Dim Creating As IAsyncResult = Post(Sub() Designer.ModDesignerCreateModButton.PerformClick())
+        Assert.NotEqual("The mod file was successfully created.", Answer())
+        Await(Creating)
+        Assert.False(Run(Function() Designer.ModDesignerFinishPanel.Visible))
     End Sub
 
     <Fact>
