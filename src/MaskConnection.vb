@@ -137,6 +137,9 @@ errhandler:
     Private Sub WebClientServerCheck1_DownloadFileCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs) Handles WebClientServerCheck1.DownloadFileCompleted
         If My.Computer.FileSystem.FileExists(frmMain.LocalSettings & frmMain.Server1AvailableTxt) = True Then
             On Error GoTo errhandler
+        Else
+            ' The download failed and left no file: the server stays unavailable.
+            GoTo errhandler
         End If
         Dim Server1AvailableStateCheck As Double
         Server1AvailableStateCheck = My.Computer.FileSystem.ReadAllText(frmMain.LocalSettings & frmMain.Server1AvailableTxt)
@@ -160,6 +163,9 @@ errhandler:
     Private Sub WebClientServerCheck2_DownloadFileCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs) Handles WebClientServerCheck2.DownloadFileCompleted
         If My.Computer.FileSystem.FileExists(frmMain.LocalSettings & frmMain.Server2AvailableTxt) = True Then
             On Error GoTo errhandler
+        Else
+            ' The download failed and left no file: the server stays unavailable.
+            GoTo errhandler
         End If
         Dim Server2AvailableStateCheck As Double
         Server2AvailableStateCheck = My.Computer.FileSystem.ReadAllText(frmMain.LocalSettings & frmMain.Server2AvailableTxt)
@@ -184,6 +190,9 @@ errhandler:
     Private Sub WebClientServerCheck3_DownloadFileCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs) Handles WebClientServerCheck3.DownloadFileCompleted
         If My.Computer.FileSystem.FileExists(frmMain.LocalSettings & frmMain.Server3AvailableTxt) = True Then
             On Error GoTo errhandler
+        Else
+            ' The download failed and left no file: the server stays unavailable.
+            GoTo errhandler
         End If
         Dim Server3AvailableStateCheck As Double
         Server3AvailableStateCheck = My.Computer.FileSystem.ReadAllText(frmMain.LocalSettings & frmMain.Server3AvailableTxt)
@@ -315,9 +324,11 @@ errhandler:
     Dim WithEvents myWebClientVersionCheck As New Net.WebClient
     Friend WithEvents WebClientVersionCheck As New Net.WebClient
     Private Sub WebClientVersionCheck_DownloadFileCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs) Handles WebClientVersionCheck.DownloadFileCompleted
-        If frmMain.NetState = 4 Then
+        ' A failed download leaves no version to compare.
+        If frmMain.NetState = 4 And e.Error Is Nothing Then
             Dim OnlineVersionCheck As String
-            OnlineVersionCheck = Convert.ToString(My.Computer.FileSystem.ReadAllText(frmMain.LocalSettings & frmMain.NehrimVersionTxt))
+            ' A line break after the version is not part of it.
+            OnlineVersionCheck = Convert.ToString(My.Computer.FileSystem.ReadAllText(frmMain.LocalSettings & frmMain.NehrimVersionTxt)).Trim()
             frmMain.StartInfollReader()
             If OnlineVersionCheck = Application.ProductVersion Then
                 frmMain.ButtonUpdate.Enabled = False
@@ -328,7 +339,8 @@ errhandler:
                     My.Computer.FileSystem.DeleteFile(frmMain.LocalBaseFolder & frmMain.LocalUpdateFolder & "UpdateDownloaded")
                 End If
             Else
-                If OnlineVersionCheck > Application.ProductVersion Then
+                ' Compared part by part as numbers, so that 1.10 comes after 1.9.
+                If New Version(OnlineVersionCheck) > New Version(Application.ProductVersion) Then
                     frmMain.LabelShowPercent.Visible = True
                     frmMain.LabelShowPercent.Text = frmMain.MsgUpdate01Note & OnlineVersionCheck & " (" & frmMain.Language & ") " & frmMain.MsgUpdate02Note
                     frmMain.UpdateSymbol.Visible = True
