@@ -499,7 +499,7 @@ Partial Public Class MaskSettings
         NewINI.WriteLine("bUseMultiThreadedFaceGen=1")
         NewINI.WriteLine("bBackgroundCellLoads=0")
         NewINI.WriteLine("bLoadHelmetsInBackground=0")
-        NewINI.WriteLine("iBackgroundLoadLoading=0)")
+        NewINI.WriteLine("iBackgroundLoadLoading=0")
         NewINI.WriteLine("")
         NewINI.WriteLine("")
         ' Blank lines do not end a section, so this key still belongs to [BackgroundLoad]. Only a
@@ -667,7 +667,7 @@ Partial Public Class MaskSettings
         NewINI.WriteLine("[GeneralWarnings]")
         ' A doubled quote inside a Visual Basic string literal is written as a single quote, so
         ' ""Warnings.txt"" appears in the file as "Warnings.txt".
-        NewINI.WriteLine("SGeneralMasterMismatchWarning=Ein oder mehr Plugins konnten die korrekten Versionen der Master-Dateien nicht finden, auf denen sie beruhen. Während des Ladens oder Spielens können Fehler auftreten. Sie finden weitere Informationen in der Datei ""Warnings.txt"".""")
+        NewINI.WriteLine("SGeneralMasterMismatchWarning=Ein oder mehr Plugins konnten die korrekten Versionen der Master-Dateien nicht finden, auf denen sie beruhen. Während des Ladens oder Spielens können Fehler auftreten. Sie finden weitere Informationen in der Datei ""Warnings.txt"".")
         NewINI.WriteLine("")
         ' The %s is written literally; this code never fills it in.
         NewINI.WriteLine("SMasterMismatchWarning=Eine der Dateien, von denen ""%s"" abhängt, ist seit der letzten Speicherung verändert worden. Das kann zu Fehlern führen. Eine erneute Speicherung lässt diese Nachricht verschwinden, repariert jedoch nicht unbedingt einen Fehler.")

@@ -123,7 +123,7 @@ Partial Public Class MaskSettings
 
             If StartUpSavePath > Nothing Then
                 SettingsLocalSavePath.Text = StandardOblivionFolder & StartUpSavePath
-            ElseIf StartUpSavePath = " " Then
+            ElseIf StartUpSavePath = "" Then
                 SettingsLocalSavePath.Text = StandardOblivionFolder & StandardSaveFolder
             End If
 

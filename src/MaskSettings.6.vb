@@ -13,9 +13,10 @@ Partial Public Class MaskSettings
         Dim TempString As String
         Dim splitstring(1) As String
         'Resolution
-        If ComboBoxResolution.Text = frmMain.MsgSettingsResEdit Or ComboBoxResolution.Text = "" Or ComboBoxResolution.Text = frmMain.MsgSettingsResBreak Then
-            ' An empty, placeholder or break-only entry falls back to the current PubSizeW and
-            ' PubSizeH, which are also written back into the box.
+        If ComboBoxResolution.Text = frmMain.MsgSettingsResEdit Or ComboBoxResolution.Text = "" Or ComboBoxResolution.Text = frmMain.MsgSettingsResBreak Or Not ComboBoxResolution.Text.Contains(frmMain.MsgSettingsResBreak) Then
+            ' An empty, placeholder or break-only entry, or one without the break character,
+            ' falls back to the current PubSizeW and PubSizeH, which are also written back into
+            ' the box.
             ComboBoxResolution.Text = PubSizeW + frmMain.MsgSettingsResBreak + PubSizeH
             TempString = ComboBoxResolution.Text
             ' The text must contain the break character; otherwise the split gives one element and
@@ -415,9 +416,9 @@ Partial Public Class MaskSettings
             SaveScreenshot = "0"
         End If
 
-        ' The text is converted to a number for this test, so text that does not parse as a number
-        ' raises an exception. Zero or negative values store "0".
-        If SettingsScreenshotsIndexBox.Text > 0 Then
+        ' The text is converted to a number for this test only when it is one. Empty or other
+        ' text, zero or negative values store "0".
+        If IsNumeric(SettingsScreenshotsIndexBox.Text) AndAlso SettingsScreenshotsIndexBox.Text > 0 Then
             SaveScreenshotIndex = SettingsScreenshotsIndexBox.Text
         Else
             SaveScreenshotIndex = "0"

@@ -265,10 +265,11 @@ Partial Public Class MaskSettings
                     On Error Resume Next
                     ' The old file is deleted before the rename because RenameFile fails while
                     ' Oblivion.ini still exists. Under On Error Resume Next a failed delete or
-                    ' rename does not stop the method, and the tab control and DoOnce are still
-                    ' reset.
+                    ' rename does not stop the method: its error is shown, and the tab control and
+                    ' DoOnce are still reset.
                     My.Computer.FileSystem.DeleteFile(IniPath & "Oblivion.ini")
                     My.Computer.FileSystem.RenameFile(IniPath & "NehrimWrite.ini", "Oblivion.ini")
+                    If Err.Number <> 0 Then MessageBox.Show(Err.Description)
                     TabControl1.Enabled = True
                     DoOnce = 0
                 End If
@@ -278,6 +279,7 @@ Partial Public Class MaskSettings
                         On Error Resume Next
                         My.Computer.FileSystem.DeleteFile(IniPath & "Oblivion.ini")
                         My.Computer.FileSystem.RenameFile(IniPath & "NehrimWrite.ini", "Oblivion.ini")
+                        If Err.Number <> 0 Then MessageBox.Show(Err.Description)
                         TabControl1.Enabled = True
                         DoOnce = 0
                         Exit Sub

@@ -96,8 +96,8 @@ Partial Public Class MaskSettings
             Dim MsgBoxResult As String = MsgBox(frmMain.MsgSettingsINIReset, 4)
             If MsgBoxResult = vbNo Then
             Else
-                ' Any error in the delete, the message or INICreator jumps to the empty label
-                ' below. The sub then ends silently, and the file may already be gone.
+                ' Any error in the delete, the message or INICreator jumps to the label below,
+                ' which shows it: the file may already be gone.
                 On Error GoTo SettingsINIResetError
                 My.Computer.FileSystem.DeleteFile(IniPath & "Oblivion.ini")
                 MessageBox.Show(frmMain.MsgSettingsINICreateNew)
@@ -112,6 +112,7 @@ Partial Public Class MaskSettings
         Exit Sub
 
 SettingsINIResetError:
+        MessageBox.Show(Err.Description)
 
     End Sub
 
@@ -238,24 +239,24 @@ SettingsINIResetError:
 
     Public Sub SelectedLine()
         ' Each FormResSave flag that equals 1 stores the typed text plus MsgSettingsResSaved in
-        ' its own entry, at offset 0, 1 or 2 from the selected item. If several flags are set,
-        ' each one writes.
+        ' its own entry, slot 1, 2 or 3 being entry 0, 1 or 2, the three MsgSettingsResEdit lines
+        ' of the default file. If several flags are set, each one writes.
         If FormResSave.SaveRes01ButtonClicked = 1 Then
             ResConfigTemp = ComboBoxResolution.Text
             ResConfigTemp = ResConfigTemp & frmMain.MsgSettingsResSaved
-            ConfigRes_Array(ComboBoxResolution.SelectedItem) = ResConfigTemp
+            ConfigRes_Array(0) = ResConfigTemp
         End If
 
         If FormResSave.SaveRes02ButtonClicked = 1 Then
             ResConfigTemp = ComboBoxResolution.Text
             ResConfigTemp = ResConfigTemp & frmMain.MsgSettingsResSaved
-            ConfigRes_Array(ComboBoxResolution.SelectedItem + 1) = ResConfigTemp
+            ConfigRes_Array(1) = ResConfigTemp
         End If
 
         If FormResSave.SaveRes03ButtonClicked = 1 Then
             ResConfigTemp = ComboBoxResolution.Text
             ResConfigTemp = ResConfigTemp & frmMain.MsgSettingsResSaved
-            ConfigRes_Array(ComboBoxResolution.SelectedItem + 2) = ResConfigTemp
+            ConfigRes_Array(2) = ResConfigTemp
         End If
 
         SettingsResSaveButton.Enabled = False
@@ -311,9 +312,9 @@ SettingsINIResetError:
             Process.Start(IniPath)
         Else
             ' Only an empty IniPath falls back to the working directory. That value is stored in
-            ' IniPath, so later checks in this control use it too.
+            ' IniPath with a closing separator, so later checks in this control use it too.
             If IniPath = "" Then
-                IniPath = Directory.GetCurrentDirectory
+                IniPath = Directory.GetCurrentDirectory & "/"
                 Process.Start(IniPath)
             Else
                 SettingsOpenINIDirectory.Enabled = False

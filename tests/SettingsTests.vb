@@ -162,6 +162,14 @@ Public Class SettingsTests
                 End Sub)
             Assert.Equal(Typed & " (Saved)", File.ReadAllLines(ConfigRes)(Slot - 1))
         Next
+        ' A listed resolution picked after typing goes to the chosen slot as well.
+        Run(Sub()
+                Raise(Settings.ComboBoxResolution, "TextUpdate", EventArgs.Empty)
+                Settings.ComboBoxResolution.SelectedIndex = 6
+                Settings.SettingsResSaveButton.PerformClick()
+                NehrimLauncher.My.MyProject.Forms.FormResSave.SaveRes02Button.PerformClick()
+            End Sub)
+        Assert.Equal({"1600x901 (Saved)", "800x600 (Saved)", "1600x903 (Saved)"}, File.ReadAllLines(ConfigRes).Take(3))
         Run(Sub()
                 Settings.ComboBoxResolution.Text = "1600"
                 Raise(Settings.ComboBoxResolution, "TextUpdate", EventArgs.Empty)
@@ -177,6 +185,28 @@ Public Class SettingsTests
                 Settings.SettingsAcceptButton.PerformClick()
             End Sub)
         Assert.Contains("iSize H=902", File.ReadAllLines(Ini))
+    End Sub
+
+    <Fact>
+    Public Sub AcceptTakesAResolutionWithoutXAndAnEmptyScreenshotIndexAsTheyCanBe()
+        File.WriteAllText(Ini, DefaultIni().Replace("iScreenShotIndex=0", "iScreenShotIndex=7"))
+        Dim Settings As MaskSettings = OpenSettings()
+        Run(Sub()
+                Assert.Equal("7", Settings.SettingsScreenshotsIndexBox.Text)
+                Settings.SettingsScreenshotsIndexBox.Text = ""
+                Settings.SettingsAcceptButton.PerformClick()
+            End Sub)
+        Assert.Contains("iScreenShotIndex=0", IniLines())
+
+        ' Typed without its x, the resolution falls back to the one loaded.
+        Run(Sub()
+                CType(Settings.ParentForm, frmMain).ButtonSettings.PerformClick()
+                Settings.ComboBoxResolution.Text = "1600"
+                Settings.SettingsAcceptButton.PerformClick()
+                Assert.Equal("1280x1024", Settings.ComboBoxResolution.Text)
+                Assert.True(Settings.TabControl1.Enabled)
+            End Sub)
+        Assert.Contains("iSize W=1280", IniLines())
     End Sub
 
     <Fact>
