@@ -173,6 +173,8 @@ Public Class MaskVideo
     End Sub
 
     Private Sub WebClientVideo_DownloadFileCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs) Handles WebClientVideo.DownloadFileCompleted
+        ' What a failed download left is no list: VideoChoice then finds none.
+        If (e.Error IsNot Nothing Or e.Cancelled) And My.Computer.FileSystem.FileExists(frmMain.LocalSettings + "yuvi.txt") Then My.Computer.FileSystem.DeleteFile(frmMain.LocalSettings + "yuvi.txt")
         VideoChoice()
     End Sub
 
@@ -189,7 +191,8 @@ Public Class MaskVideo
         Dim objReader As StreamReader
         Dim Once2 As Byte
         If Once2 = 0 Then
-            If My.Computer.FileSystem.FileExists(frmMain.LocalSettings + "yuvi.txt") Then
+            ' An empty list holds no video to draw and counts as no list.
+            If My.Computer.FileSystem.FileExists(frmMain.LocalSettings + "yuvi.txt") AndAlso FileLen(frmMain.LocalSettings + "yuvi.txt") > 0 Then
                 objReader = New StreamReader(frmMain.LocalSettings + "yuvi.txt")
 
                 Do While objReader.EndOfStream <> True
@@ -249,6 +252,7 @@ Public Class MaskVideo
 
         If ReadNextPrevVidIndex = MaxVideoIndex - 1 Then
             ReadNextPrevVidIndex = 0
+            ReadVideoLine = 1
             VideoChoice()
         Else
             ReadNextPrevVidIndex += 1
@@ -259,7 +263,8 @@ Public Class MaskVideo
 
     Private Sub ButtonUserPrevious_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonUserPrevious.Click
         If ReadNextPrevVidIndex < 1 Then
-            ReadNextPrevVidIndex = MaxVideoIndex
+            ReadNextPrevVidIndex = MaxVideoIndex - 1
+            ReadVideoLine = 1
             VideoChoice()
         Else
             ReadNextPrevVidIndex -= 1

@@ -29,9 +29,12 @@ Public Class VideoTests
                     Videos.ButtonUserNext.PerformClick()
                 Next
                 Assert.Equal(Codes.Last, Videos.VideoCode.Text)
+                ' Both ends of the list wrap around.
                 Videos.ButtonUserNext.PerformClick()
-                Assert.Contains(Videos.VideoCode.Text, Codes)
-                Assert.Equal("http://video.example/v/" & Videos.VideoCode.Text, Videos.FlashPlayer1.MovieLabel.Text)
+                Assert.Equal(Codes(0), Videos.VideoCode.Text)
+                Assert.Equal("http://video.example/v/" & Codes(0), Videos.FlashPlayer1.MovieLabel.Text)
+                Videos.ButtonUserPrevious.PerformClick()
+                Assert.Equal(Codes.Last, Videos.VideoCode.Text)
                 Main.ButtonVideos.PerformClick()
                 Assert.False(Videos.Visible)
             End Sub)
@@ -47,6 +50,25 @@ Public Class VideoTests
         Run(Sub() Main.ButtonVideos.PerformClick())
         Assert.Equal("(No videos loaded)", Run(Function() Videos.UserVideosFoundLabel.Text))
         Await(Post(Sub() Videos.ButtonUser.PerformClick()), "User videos cannot be shown as there is no connection to the server.")
+    End Sub
+
+    <Fact>
+    Public Sub AnEmptyOrUndownloadableListGivesNoUserVideo()
+        Dim Game As New GameFolder()
+        Server.Write("yuvi.txt", "")
+        Dim Main As frmMain = OpenOnline(Game)
+        WaitFor(Function() Main.Vidurl = "http://video.example/v/", "infoll.sur")
+        Await(Post(Sub() Main.ButtonVideos.PerformClick()), "User videos cannot be shown as there is no connection to the server.")
+        Await(Post(Sub() Main.MaskVideoMainForm.ButtonUser.PerformClick()), "User videos cannot be shown as there is no connection to the server.")
+
+        ' A list the server does not have leaves none behind to read at the next start.
+        Game = New GameFolder()
+        Server.Write("yuvi.txt", "")
+        File.Delete(Server.Data & "yuvi.txt")
+        Main = OpenOnline(Game)
+        WaitFor(Function() Main.Vidurl = "http://video.example/v/", "infoll.sur")
+        Await(Post(Sub() Main.ButtonVideos.PerformClick()), "User videos cannot be shown as there is no connection to the server.")
+        Assert.False(File.Exists(Game.File("NehrimLauncherData/en/yuvi.txt")))
     End Sub
 
 End Class
