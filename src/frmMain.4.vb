@@ -279,6 +279,8 @@ Partial Public Class frmMain
                 End If
 
             Catch ex As Exception
+                ' Without an answer from the server, the info file from an earlier start is read.
+                If My.Computer.FileSystem.FileExists(dest) Then StartInfollModReader()
                 Exit Sub
             End Try
 
@@ -289,7 +291,8 @@ Partial Public Class frmMain
 
     Private Sub myWebClientInfoll_DownloadFileCompleted(sender As Object, e As AsyncCompletedEventArgs) Handles myWebClientInfoll.DownloadFileCompleted
 
-        StartInfollModReader()
+        ' A failed download leaves nothing to read: the window keeps its own picture, as without the server.
+        If e.Error Is Nothing And Not e.Cancelled Then StartInfollModReader() Else ReadyForCL()
         myWebClientInfoll.Dispose()
 
     End Sub
@@ -551,6 +554,8 @@ Partial Public Class frmMain
                 End If
 
             Catch ex As Exception
+                ' A picture the server does not answer for is passed over, as a failed download is.
+                CLDoNext()
                 Exit Sub
             End Try
 

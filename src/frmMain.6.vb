@@ -292,7 +292,7 @@ Partial Public Class frmMain
     ''' Only minimizes; the process keeps running, unlike with the two exit buttons.
     ''' </summary>
     Private Sub ButtonMinimized_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonMinimized.Click
-        ButtonMinimized.Image = My.Resources.CloseButtonXOver
+        ButtonMinimized.Image = My.Resources.MinimizeButtonOver
         Me.WindowState = FormWindowState.Minimized
     End Sub
 

@@ -36,7 +36,8 @@ Public Class DownloadTests
     <Fact>
     Public Sub NoToTheUpdateQuestionDownloadsNothing()
         Dim Game As New GameFolder()
-        Server.Write("nehrimversion.txt", "1.0.1")
+        ' A version file as editors save it, with a line break at its end.
+        Server.Write("nehrimversion.txt", "1.0.1" & vbLf)
         Dim Main As frmMain = OpenOnline(Game)
         Dim Posted As IAsyncResult = Post(Sub() Main.ButtonUpdate.PerformClick())
         Assert.StartsWith("A new version of Nehrim v1.0.1 (EN) is available.", Answer(DialogResult.No))

@@ -22,6 +22,14 @@ Public Class ServerTests
     End Sub
 
     <Fact>
+    Public Sub TheSameVersionEndingInALineBreakIsNoUpdate()
+        Dim Game As New GameFolder()
+        Server.Write("nehrimversion.txt", "1.0.0" & vbCrLf)
+        Dim Main As frmMain = OpenOnline(Game)
+        Assert.False(Run(Function() Main.UpdateNote.Visible Or Main.ButtonUpdate.Enabled))
+    End Sub
+
+    <Fact>
     Public Sub AGreaterServerVersionShowsTheUpdateNotice()
         Dim Game As New GameFolder()
         Server.Write("nehrimversion.txt", "1.0.1")
@@ -89,6 +97,13 @@ Public Class ServerTests
                 Main.ButtonCNext.PerformClick()
                 Assert.Equal(Color.FromArgb(40, 90, 160).ToArgb(), CType(Main.LCPictureBox.Image, Bitmap).GetPixel(0, 0).ToArgb())
             End Sub)
+
+        ' At the next start the first picture is cached as on the server; the second, changed
+        ' there since, is fetched anew.
+        Server.Pad("clpics/lc_01.png", 1)
+        Main = OpenOnline(Game)
+        WaitFor(Function() New FileInfo(Game.File("NehrimLauncherData/en/clpics/lc_01.png")).Length = 1048576, "the changed picture")
+        Assert.Empty(Errors)
     End Sub
 
 End Class
