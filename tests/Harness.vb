@@ -81,8 +81,10 @@ Friend Module Ui
     End Sub
 
     ''' <summary>
-    ''' Waits for a message box, closes it with Result and returns its text once the box is gone
-    ''' and the code that opened it goes on.
+    ''' Waits for a message box, closes it with Result and returns its text once the box is gone.
+    ''' Posted work that opened it then goes on, and Await waits for it; an event handler that
+    ''' opened it, such as a download's completion, may go on only later, so wait with WaitFor
+    ''' for what it does after the box.
     ''' </summary>
     Function Answer(Optional ByVal Result As DialogResult = DialogResult.OK, Optional ByVal Seconds As Integer = 30, Optional ByVal Record As Action(Of String) = Nothing) As String
         Dim Text As String = Nothing

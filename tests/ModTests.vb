@@ -133,8 +133,9 @@ Public Class ModTests
                                              End Sub)
         Assert.Contains("404", Answer())
         Await(Download)
+        ' The completion handler that showed the box goes on after it: wait for what it does then.
+        WaitFor(Function() Mods.ModsModDownloadButton.Enabled, "the download button after the failed download")
         Assert.Empty(Errors)
-        Assert.True(Run(Function() Mods.ModsModDownloadButton.Enabled))
         Assert.False(File.Exists(Game.File("GameStandIn.log")))
     End Sub
 
