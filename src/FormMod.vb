@@ -238,12 +238,12 @@ Partial Public Class FormMod
             DoOnce = 2
         End If
         'Print The Mod File
-        Dim PrintMyFile As Integer
+        Dim DroppedFileIndex As Integer
         'Object myFiles
         MyFiles = e.Data.GetData(DataFormats.FileDrop)
-        For PrintMyFile = 0 To MyFiles.Length - 1
-            ModDesignerDataTree.SelectedNode.Nodes.Add(MyFiles(PrintMyFile))
-            SaveFiles(ModFileIndex) = MyFiles(PrintMyFile)
+        For DroppedFileIndex = 0 To MyFiles.Length - 1
+            ModDesignerDataTree.SelectedNode.Nodes.Add(MyFiles(DroppedFileIndex))
+            SaveFiles(ModFileIndex) = MyFiles(DroppedFileIndex)
             ModFileIndex = ModFileIndex + 1
             DoOnce = 1
         Next
@@ -538,15 +538,15 @@ Partial Public Class FormMod
         End If
     End Sub
 
-    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ModDesignerModOpenButton.Click
+    Private Sub ModDesignerModOpenButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ModDesignerModOpenButton.Click
         Process.Start(frmMain.LocalBaseFolder + ModMyDirectory)
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ModDesignerModUploadButton.Click
+    Private Sub ModDesignerModUploadButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ModDesignerModUploadButton.Click
         Process.Start(frmMain.MsgModsModUploadURL)
     End Sub
 
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ModDesignerModCloseButton.Click
+    Private Sub ModDesignerModCloseButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ModDesignerModCloseButton.Click
         'Clear Panel&Mod
         ModDesignerFinishPanel.Visible = False
         Me.Dispose()

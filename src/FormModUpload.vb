@@ -30,11 +30,11 @@ Public Class FormModUpload
         End If
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonOnlineVersion.Click
+    Private Sub ButtonOnlineVersion_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonOnlineVersion.Click
         Process.Start(frmMain.web8)
     End Sub
 
-    Private Sub SettingsResCancelButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles FormReadCancelButton.Click
+    Private Sub FormReadCancelButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles FormReadCancelButton.Click
         Me.Close()
     End Sub
 

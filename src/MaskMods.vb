@@ -95,12 +95,12 @@ Public Class MaskMods
                 Dim response As Net.HttpWebResponse = request.GetResponse()
                 If response.StatusCode = Net.HttpStatusCode.OK Then
                     If My.Computer.FileSystem.FileExists(filePath) Then
-                        Dim oFile As Object
-                        Dim oHead As Object
-                        oFile = FileDateTime(filePath)
-                        oHead = response.LastModified
+                        Dim FileCreateDate As Object
+                        Dim FileLastModified As Object
+                        FileCreateDate = FileDateTime(filePath)
+                        FileLastModified = response.LastModified
                         request.Abort() : response.Close() 'aborting
-                        If oFile < oHead Then
+                        If FileCreateDate < FileLastModified Then
                             WebClient.DownloadFileAsync(address, filePath)
                         Else
                             ModLoadingEntrys()
@@ -435,21 +435,21 @@ Public Class MaskMods
         End If
 
         ModsModRequiredLabel.Visible = True ' SetModPartners 
-        Dim JK As String = Nothing
+        Dim RequiredText As String = Nothing
         If Mod_1AllInfos(10) <> "" And Mod_1AllInfos(10) <> "0" Then
-            JK = frmMain.MsgModsModSectionLabel & " " & Mod_1AllInfos(10)
-            ModsModRequiredLabel.Text = JK
+            RequiredText = frmMain.MsgModsModSectionLabel & " " & Mod_1AllInfos(10)
+            ModsModRequiredLabel.Text = RequiredText
         ElseIf Mod_1AllInfos(10) = "" Or Mod_1AllInfos(10) = "0" Then
-            JK = frmMain.MsgModsModSectionLabel & " " & frmMain.MsgModsModRequiredNothingLabel
-            ModsModRequiredLabel.Text = JK
+            RequiredText = frmMain.MsgModsModSectionLabel & " " & frmMain.MsgModsModRequiredNothingLabel
+            ModsModRequiredLabel.Text = RequiredText
         End If
 
         If Mod_1AllInfos(11) <> "" And Mod_1AllInfos(11) <> "0" Then
-            JK = JK & "  |  " & frmMain.MsgModsModRequiredLabel & " " & Mod_1AllInfos(11)
-            ModsModRequiredLabel.Text = JK
+            RequiredText = RequiredText & "  |  " & frmMain.MsgModsModRequiredLabel & " " & Mod_1AllInfos(11)
+            ModsModRequiredLabel.Text = RequiredText
         ElseIf Mod_1AllInfos(11) = "" Or Mod_1AllInfos(11) = "0" Then
-            JK = JK & "  |  " & frmMain.MsgModsModRequiredLabel & " " & frmMain.MsgModsModRequiredNothingLabel
-            ModsModRequiredLabel.Text = JK
+            RequiredText = RequiredText & "  |  " & frmMain.MsgModsModRequiredLabel & " " & frmMain.MsgModsModRequiredNothingLabel
+            ModsModRequiredLabel.Text = RequiredText
         End If
         ModInfoExtendedButton.Text = Mod_1AllInfos(7)
 
@@ -610,7 +610,7 @@ Public Class MaskMods
         ModNoteClickCount = 1 : ModInfoTextExpand = 0
         CountModNoteClicks()
     End Sub
-    Private Sub ModPreview1_MouseEnter(sender As Object, e As System.EventArgs) Handles ModPreview1.MouseMove
+    Private Sub ModPreview1_MouseMove(sender As Object, e As System.EventArgs) Handles ModPreview1.MouseMove
         If Mod_1AllInfos(6) = 1 Then
             ModPreview1Over.Image = My.Resources.ModPreviewOverAward
             ModPreview1Over.Visible = True
@@ -622,7 +622,7 @@ Public Class MaskMods
         End If
     End Sub
 
-    Private Sub ModPreview2_MouseEnter(sender As Object, e As System.EventArgs) Handles ModPreview2.MouseMove
+    Private Sub ModPreview2_MouseMove(sender As Object, e As System.EventArgs) Handles ModPreview2.MouseMove
         If Mod_2AllInfos(6) = 1 Then
             ModPreview2Over.Image = My.Resources.ModPreviewOverAward
             ModPreview2Over.Visible = True
@@ -633,7 +633,7 @@ Public Class MaskMods
             ModPreview2Over.BringToFront()
         End If
     End Sub
-    Private Sub ModPreview3_MouseEnter(sender As Object, e As System.EventArgs) Handles ModPreview3.MouseMove
+    Private Sub ModPreview3_MouseMove(sender As Object, e As System.EventArgs) Handles ModPreview3.MouseMove
         If Mod_3AllInfos(6) = 1 Then
             ModPreview3Over.Image = My.Resources.ModPreviewOverAward
             ModPreview3Over.Visible = True
@@ -644,7 +644,7 @@ Public Class MaskMods
             ModPreview3Over.BringToFront()
         End If
     End Sub
-    Private Sub ModPreview4_MouseEnter(sender As Object, e As System.EventArgs) Handles ModPreview4.MouseMove
+    Private Sub ModPreview4_MouseMove(sender As Object, e As System.EventArgs) Handles ModPreview4.MouseMove
         If Mod_4AllInfos(6) = 1 Then
             ModPreview4Over.Image = My.Resources.ModPreviewOverAward
             ModPreview4Over.Visible = True
@@ -655,7 +655,7 @@ Public Class MaskMods
             ModPreview4Over.BringToFront()
         End If
     End Sub
-    Private Sub ModPreview1Over_MouseEnter(sender As Object, e As System.EventArgs) Handles ModPreview1Over.MouseMove
+    Private Sub ModPreview1Over_MouseMove(sender As Object, e As System.EventArgs) Handles ModPreview1Over.MouseMove
         If (Mod_1AllInfos(0) >= 1 And Mod1Var = 0) Then
             ModsModNameLabel.Text = Mod_1AllInfos(1) & frmMain.MsgModsModVersion & Mod_1AllInfos(5)
             ModsModNameLabel.Links(0).LinkData = Mod_1AllInfos(2)
@@ -680,7 +680,7 @@ Public Class MaskMods
         ModPreview1Over.Image = Nothing
         ModPreview1Over.Parent = ModPreview1
     End Sub
-    Private Sub ModPreview2Over_MouseEnter(sender As Object, e As System.EventArgs) Handles ModPreview2Over.MouseMove
+    Private Sub ModPreview2Over_MouseMove(sender As Object, e As System.EventArgs) Handles ModPreview2Over.MouseMove
         If (Mod_2AllInfos(0) >= 1 And Mod2Var = 0) Then
             ModsModNameLabel.Text = Mod_2AllInfos(1) & frmMain.MsgModsModVersion & Mod_2AllInfos(5)
             ModsModNameLabel.Links(0).LinkData = Mod_2AllInfos(2)

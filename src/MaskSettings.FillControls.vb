@@ -127,14 +127,14 @@ Partial Public Class MaskSettings
                 SettingsLocalSavePath.Text = StandardOblivionFolder & StandardSaveFolder
             End If
 
-            'SelSeGhostRAM BEGIN
-            Dim GhostRAM As String
-            GhostRAM = HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "uInterior Cell Buffer")))
-            GhostRAM = GhostRAM.Replace("uInterior Cell Buffer", "")
-            GhostRAM = GhostRAM.Replace(" ", "")
-            GhostRAM = GhostRAM.Replace("=", "")
+            'SelSeInteriorCellBuffer BEGIN
+            Dim InteriorCellBuffer As String
+            InteriorCellBuffer = HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "uInterior Cell Buffer")))
+            InteriorCellBuffer = InteriorCellBuffer.Replace("uInterior Cell Buffer", "")
+            InteriorCellBuffer = InteriorCellBuffer.Replace(" ", "")
+            InteriorCellBuffer = InteriorCellBuffer.Replace("=", "")
 
-            If (GhostRAM = 3) = True Or 2 Or 1 Or 0 Or 0 Then
+            If (InteriorCellBuffer = 3) = True Or 2 Or 1 Or 0 Or 0 Then
 
                 SettingsOptimizeRAMCheckBox.CheckState = 0
                 TrackBarMemoryLabel01.Enabled = False
@@ -148,22 +148,22 @@ Partial Public Class MaskSettings
 
             ' The cell buffer sizes 4, 6, 9 and 12 tick the RAM box and select trackbar stops 0 to
             ' 3. Any other size leaves the box and trackbar as the block above set them.
-            If GhostRAM = 4 = True Then
+            If InteriorCellBuffer = 4 = True Then
                 SettingsOptimizeRAMCheckBox.CheckState = 1
                 SettingsOptimizeTrackBarMemory.Value = 0
             End If
 
-            If GhostRAM = 6 = True Then
+            If InteriorCellBuffer = 6 = True Then
                 SettingsOptimizeRAMCheckBox.CheckState = 1
                 SettingsOptimizeTrackBarMemory.Value = 1
             End If
 
-            If GhostRAM = 9 = True Then
+            If InteriorCellBuffer = 9 = True Then
                 SettingsOptimizeRAMCheckBox.CheckState = 1
                 SettingsOptimizeTrackBarMemory.Value = 2
             End If
 
-            If GhostRAM = 12 = True Then
+            If InteriorCellBuffer = 12 = True Then
                 SettingsOptimizeRAMCheckBox.CheckState = 1
                 SettingsOptimizeTrackBarMemory.Value = 3
             End If

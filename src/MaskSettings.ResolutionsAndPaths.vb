@@ -91,10 +91,10 @@ Partial Public Class MaskSettings
         ' IniPath is joined to the file name with no separator added, so it must already end with
         ' a backslash.
         If My.Computer.FileSystem.FileExists(IniPath & "Oblivion.ini") Then
-            ' Style 4 is Yes/No. Only an explicit No keeps the existing file; every other answer
-            ' deletes and recreates it.
-            Dim MsgBoxResult As String = MsgBox(frmMain.MsgSettingsINIReset, 4)
-            If MsgBoxResult = vbNo Then
+            ' Only an explicit No keeps the existing file; every other answer deletes and
+            ' recreates it.
+            Dim ResetAnswer As String = MsgBox(frmMain.MsgSettingsINIReset, MsgBoxStyle.YesNo)
+            If ResetAnswer = vbNo Then
             Else
                 ' Any error in the delete, the message or INICreator jumps to the label below,
                 ' which shows it: the file may already be gone.

@@ -11,196 +11,196 @@ Partial Public Class MaskSettings
 
         If DoOnce = 0 Then
 
-            Dim SootSaver As String
+            Dim IniLine As String
 
-            SootSaver = "iSize W=" & SaveSizeW
+            IniLine = "iSize W=" & SaveSizeW
             ' Each setting replaces a whole line of the held file. SettingsEntrys_arr gives the
             ' key's position, and HoldIniIndex_arr maps that position to the line in
             ' HoldIniValue_arr. If a key is not in SettingsEntrys_arr, IndexOf returns -1 and the
             ' lookup throws.
-            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "iSize W"))) = SootSaver
+            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "iSize W"))) = IniLine
 
-            SootSaver = "iSize H=" & SaveSizeH
-            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "iSize H"))) = SootSaver
+            IniLine = "iSize H=" & SaveSizeH
+            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "iSize H"))) = IniLine
 
-            SootSaver = "SLocalSavePath=" & SaveSavePath
-            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "SLocalSavePath"))) = SootSaver
+            IniLine = "SLocalSavePath=" & SaveSavePath
+            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "SLocalSavePath"))) = IniLine
 
-            SootSaver = "iMultiSample=" & SaveAntiAliasing
-            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "iMultiSample"))) = SootSaver
+            IniLine = "iMultiSample=" & SaveAntiAliasing
+            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "iMultiSample"))) = IniLine
 
-            SootSaver = "iTexMipMapSkip=" & SaveTextureSize
-            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "iTexMipMapSkip"))) = SootSaver
+            IniLine = "iTexMipMapSkip=" & SaveTextureSize
+            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "iTexMipMapSkip"))) = IniLine
 
-            SootSaver = "bFull Screen=" & SaveResolutionMode
-            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "bFull Screen"))) = SootSaver
+            IniLine = "bFull Screen=" & SaveResolutionMode
+            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "bFull Screen"))) = IniLine
 
-            SootSaver = "bDisplayLODLand=" & SaveLodLand
-            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "bDisplayLODLand"))) = SootSaver
+            IniLine = "bDisplayLODLand=" & SaveLodLand
+            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "bDisplayLODLand"))) = IniLine
 
-            SootSaver = "bDisplayLODBuildings=" & SaveLodBuildings
-            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "bDisplayLODBuildings"))) = SootSaver
+            IniLine = "bDisplayLODBuildings=" & SaveLodBuildings
+            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "bDisplayLODBuildings"))) = IniLine
 
-            SootSaver = "bDisplayLODTrees=" & SaveLodTrees
-            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "bDisplayLODTrees"))) = SootSaver
+            IniLine = "bDisplayLODTrees=" & SaveLodTrees
+            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "bDisplayLODTrees"))) = IniLine
 
-            SootSaver = "bUseBlurShader=" & SaveBlurMode
-            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "bUseBlurShader"))) = SootSaver
+            IniLine = "bUseBlurShader=" & SaveBlurMode
+            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "bUseBlurShader"))) = IniLine
 
-            SootSaver = "bDoHighDynamicRange=" & SaveHDRMode
-            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "bDoHighDynamicRange"))) = SootSaver
+            IniLine = "bDoHighDynamicRange=" & SaveHDRMode
+            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "bDoHighDynamicRange"))) = IniLine
 
-            SootSaver = "bAllowScreenShot=" & SaveScreenshot
-            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "bAllowScreenShot"))) = SootSaver
+            IniLine = "bAllowScreenShot=" & SaveScreenshot
+            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "bAllowScreenShot"))) = IniLine
 
-            SootSaver = "iScreenShotIndex=" & SaveScreenshotIndex
-            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "iScreenShotIndex"))) = SootSaver
-
-
-            SootSaver = "uInterior Cell Buffer=" & SaveInteriorCellBuffer
-            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "uInterior Cell Buffer"))) = SootSaver
-
-            SootSaver = "uExterior Cell Buffer=" & SaveExteriorCellBuffer
-            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "uExterior Cell Buffer"))) = SootSaver
-
-            SootSaver = "iPreloadSizeLimit=" & SavePreloadSizeLimit
-            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "iPreloadSizeLimit"))) = SootSaver
-
-            SootSaver = "bUseThreadedBlood=" & SaveThreadingBlood
-            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "bUseThreadedBlood"))) = SootSaver
-
-            SootSaver = "bUseThreadedMorpher=" & SaveThreadingMorpher
-            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "bUseThreadedMorpher"))) = SootSaver
-
-            SootSaver = "bUseThreadedTempEffects=" & SaveThreadingTempEffects
-            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "bUseThreadedTempEffects"))) = SootSaver
-
-            SootSaver = "bUseThreadedParticleSystem=" & SaveThreadingParticleSystem
-            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "bUseThreadedParticleSystem"))) = SootSaver
-
-            SootSaver = "bUseMultiThreadedTrees=" & SaveThreadingTrees
-            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "bUseMultiThreadedTrees"))) = SootSaver
-
-            SootSaver = "bUseMultiThreadedFaceGen=" & SaveThreadingFaceGen
-            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "bUseMultiThreadedFaceGen"))) = SootSaver
-
-            SootSaver = "iNumHavokThreads=" & SaveThreadingHavok
-            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "iNumHavokThreads"))) = SootSaver
-
-            SootSaver = "iThreads=" & SaveThreadingThreads
-            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "iThreads"))) = SootSaver
-
-            SootSaver = "iOpenMPLevel=" & SaveThreadingOpenMPLevel
-            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "iOpenMPLevel"))) = SootSaver
+            IniLine = "iScreenShotIndex=" & SaveScreenshotIndex
+            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "iScreenShotIndex"))) = IniLine
 
 
-            SootSaver = "bUseWaterReflections=" & SaveWaterReflection
-            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "bUseWaterReflections"))) = SootSaver
+            IniLine = "uInterior Cell Buffer=" & SaveInteriorCellBuffer
+            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "uInterior Cell Buffer"))) = IniLine
 
-            SootSaver = "bUseWaterReflectionsMisc=" & SaveWaterReflectionMisc
-            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "bUseWaterReflectionsMisc"))) = SootSaver
+            IniLine = "uExterior Cell Buffer=" & SaveExteriorCellBuffer
+            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "uExterior Cell Buffer"))) = IniLine
 
-            SootSaver = "bUseWaterReflectionsStatics=" & SaveWaterReflectionStatics
-            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "bUseWaterReflectionsStatics"))) = SootSaver
+            IniLine = "iPreloadSizeLimit=" & SavePreloadSizeLimit
+            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "iPreloadSizeLimit"))) = IniLine
 
-            SootSaver = "bUseWaterReflectionsTrees=" & SaveWaterReflectionTrees
-            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "bUseWaterReflectionsTrees"))) = SootSaver
+            IniLine = "bUseThreadedBlood=" & SaveThreadingBlood
+            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "bUseThreadedBlood"))) = IniLine
 
-            SootSaver = "bUseWaterReflectionsActors=" & SaveWaterReflectionActors
-            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "bUseWaterReflectionsActors"))) = SootSaver
+            IniLine = "bUseThreadedMorpher=" & SaveThreadingMorpher
+            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "bUseThreadedMorpher"))) = IniLine
 
-            SootSaver = "bDynamicWindowReflections=" & SaveWindowReflections
-            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "bDynamicWindowReflections"))) = SootSaver
+            IniLine = "bUseThreadedTempEffects=" & SaveThreadingTempEffects
+            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "bUseThreadedTempEffects"))) = IniLine
 
+            IniLine = "bUseThreadedParticleSystem=" & SaveThreadingParticleSystem
+            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "bUseThreadedParticleSystem"))) = IniLine
 
-            SootSaver = "bActorSelfShadowing=" & SaveActorSelfShadowing
-            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "bActorSelfShadowing"))) = SootSaver
+            IniLine = "bUseMultiThreadedTrees=" & SaveThreadingTrees
+            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "bUseMultiThreadedTrees"))) = IniLine
 
-            SootSaver = "bEquippedTorchesCastShadows=" & SaveShadowTorch
-            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "bEquippedTorchesCastShadows"))) = SootSaver
+            IniLine = "bUseMultiThreadedFaceGen=" & SaveThreadingFaceGen
+            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "bUseMultiThreadedFaceGen"))) = IniLine
 
-            SootSaver = "iShadowMapResolution=" & SaveShadowResActors
-            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "iShadowMapResolution"))) = SootSaver
+            IniLine = "iNumHavokThreads=" & SaveThreadingHavok
+            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "iNumHavokThreads"))) = IniLine
 
-            SootSaver = "iShadowFilter=" & SaveShadowSoft
-            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "iShadowFilter"))) = SootSaver
+            IniLine = "iThreads=" & SaveThreadingThreads
+            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "iThreads"))) = IniLine
 
-            SootSaver = "iCanopyShadowScale=" & SaveShadowResTrees
-            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "iCanopyShadowScale"))) = SootSaver
-
-            SootSaver = "iActorShadowCountInt=" & SaveShadowNPCInt
-            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "iActorShadowCountInt"))) = SootSaver
-
-            SootSaver = "iActorShadowCountExt=" & SaveShadowNPCExt
-            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "iActorShadowCountExt"))) = SootSaver
-
-            SootSaver = "bDoCanopyShadowPass=" & SaveShadowTrees
-            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "bDoCanopyShadowPass"))) = SootSaver
-
-            SootSaver = "bShadowsOnGrass=" & SaveShadowGrass
-            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "bShadowsOnGrass"))) = SootSaver
+            IniLine = "iOpenMPLevel=" & SaveThreadingOpenMPLevel
+            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "iOpenMPLevel"))) = IniLine
 
 
-            SootSaver = "bUseHardDriveCache=" & SaveHardDriveCache
-            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "bUseHardDriveCache"))) = SootSaver
+            IniLine = "bUseWaterReflections=" & SaveWaterReflection
+            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "bUseWaterReflections"))) = IniLine
+
+            IniLine = "bUseWaterReflectionsMisc=" & SaveWaterReflectionMisc
+            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "bUseWaterReflectionsMisc"))) = IniLine
+
+            IniLine = "bUseWaterReflectionsStatics=" & SaveWaterReflectionStatics
+            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "bUseWaterReflectionsStatics"))) = IniLine
+
+            IniLine = "bUseWaterReflectionsTrees=" & SaveWaterReflectionTrees
+            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "bUseWaterReflectionsTrees"))) = IniLine
+
+            IniLine = "bUseWaterReflectionsActors=" & SaveWaterReflectionActors
+            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "bUseWaterReflectionsActors"))) = IniLine
+
+            IniLine = "bDynamicWindowReflections=" & SaveWindowReflections
+            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "bDynamicWindowReflections"))) = IniLine
+
+
+            IniLine = "bActorSelfShadowing=" & SaveActorSelfShadowing
+            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "bActorSelfShadowing"))) = IniLine
+
+            IniLine = "bEquippedTorchesCastShadows=" & SaveShadowTorch
+            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "bEquippedTorchesCastShadows"))) = IniLine
+
+            IniLine = "iShadowMapResolution=" & SaveShadowResActors
+            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "iShadowMapResolution"))) = IniLine
+
+            IniLine = "iShadowFilter=" & SaveShadowSoft
+            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "iShadowFilter"))) = IniLine
+
+            IniLine = "iCanopyShadowScale=" & SaveShadowResTrees
+            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "iCanopyShadowScale"))) = IniLine
+
+            IniLine = "iActorShadowCountInt=" & SaveShadowNPCInt
+            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "iActorShadowCountInt"))) = IniLine
+
+            IniLine = "iActorShadowCountExt=" & SaveShadowNPCExt
+            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "iActorShadowCountExt"))) = IniLine
+
+            IniLine = "bDoCanopyShadowPass=" & SaveShadowTrees
+            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "bDoCanopyShadowPass"))) = IniLine
+
+            IniLine = "bShadowsOnGrass=" & SaveShadowGrass
+            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "bShadowsOnGrass"))) = IniLine
+
+
+            IniLine = "bUseHardDriveCache=" & SaveHardDriveCache
+            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "bUseHardDriveCache"))) = IniLine
 
             ' The integer value is written in float form, so 20 becomes "fDecalLifetime=20.0000".
-            SootSaver = "fDecalLifetime=" & SaveBloodDecal & ".0000"
-            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "fDecalLifetime"))) = SootSaver
+            IniLine = "fDecalLifetime=" & SaveBloodDecal & ".0000"
+            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "fDecalLifetime"))) = IniLine
 
-            SootSaver = "iMaxDecalsPerFrame=" & SaveDecalsPerFrame
-            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "iMaxDecalsPerFrame"))) = SootSaver
+            IniLine = "iMaxDecalsPerFrame=" & SaveDecalsPerFrame
+            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "iMaxDecalsPerFrame"))) = IniLine
 
-            SootSaver = "bDecalsOnSkinnedGeometry=" & SaveBloodOnSkin
-            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "bDecalsOnSkinnedGeometry"))) = SootSaver
+            IniLine = "bDecalsOnSkinnedGeometry=" & SaveBloodOnSkin
+            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "bDecalsOnSkinnedGeometry"))) = IniLine
 
 
             ' Same float form as the decal lifetime, so 3000 becomes
             ' "fGrassEndDistance=3000.0000".
-            SootSaver = "fGrassEndDistance=" & SaveGrassEnd & ".0000"
-            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "fGrassEndDistance"))) = SootSaver
+            IniLine = "fGrassEndDistance=" & SaveGrassEnd & ".0000"
+            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "fGrassEndDistance"))) = IniLine
 
-            SootSaver = "fGrassStartFadeDistance=" & SaveGrassStart & ".0000"
-            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "fGrassStartFadeDistance"))) = SootSaver
-
-
-            SootSaver = "bFixFaceNormals=" & SaveFaceTexture
-            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "bFixFaceNormals"))) = SootSaver
+            IniLine = "fGrassStartFadeDistance=" & SaveGrassStart & ".0000"
+            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "fGrassStartFadeDistance"))) = IniLine
 
 
-            SootSaver = "bDSoundHWAcceleration=" & SaveAudioModeHadware
-            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "bDSoundHWAcceleration"))) = SootSaver
+            IniLine = "bFixFaceNormals=" & SaveFaceTexture
+            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "bFixFaceNormals"))) = IniLine
 
-            SootSaver = "bUseSoftwareAudio3D=" & SaveAudioModeSoftware
-            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "bUseSoftwareAudio3D"))) = SootSaver
+
+            IniLine = "bDSoundHWAcceleration=" & SaveAudioModeHadware
+            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "bDSoundHWAcceleration"))) = IniLine
+
+            IniLine = "bUseSoftwareAudio3D=" & SaveAudioModeSoftware
+            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "bUseSoftwareAudio3D"))) = IniLine
 
 
             ' These six keys all take the single background loading value, so they are switched on
             ' or off together.
-            SootSaver = "bBackgroundLoadLipFiles=" & SaveBackgroundLoading
-            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "bBackgroundLoadLipFiles"))) = SootSaver
+            IniLine = "bBackgroundLoadLipFiles=" & SaveBackgroundLoading
+            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "bBackgroundLoadLipFiles"))) = IniLine
 
-            SootSaver = "bLoadBackgroundFaceGen=" & SaveBackgroundLoading
-            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "bLoadBackgroundFaceGen"))) = SootSaver
+            IniLine = "bLoadBackgroundFaceGen=" & SaveBackgroundLoading
+            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "bLoadBackgroundFaceGen"))) = IniLine
 
-            SootSaver = "bBackgroundCellLoads=" & SaveBackgroundLoading
-            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "bBackgroundCellLoads"))) = SootSaver
+            IniLine = "bBackgroundCellLoads=" & SaveBackgroundLoading
+            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "bBackgroundCellLoads"))) = IniLine
 
-            SootSaver = "bLoadHelmetsInBackground=" & SaveBackgroundLoading
-            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "bLoadHelmetsInBackground"))) = SootSaver
+            IniLine = "bLoadHelmetsInBackground=" & SaveBackgroundLoading
+            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "bLoadHelmetsInBackground"))) = IniLine
 
-            SootSaver = "iBackgroundLoadLoading=" & SaveBackgroundLoading
-            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "iBackgroundLoadLoading"))) = SootSaver
+            IniLine = "iBackgroundLoadLoading=" & SaveBackgroundLoading
+            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "iBackgroundLoadLoading"))) = IniLine
 
-            SootSaver = "bBackgroundPathing=" & SaveBackgroundLoading
-            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "bBackgroundPathing"))) = SootSaver
+            IniLine = "bBackgroundPathing=" & SaveBackgroundLoading
+            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "bBackgroundPathing"))) = IniLine
 
 
-            SootSaver = "iTreeClonesAllowed=" & SaveTreeCloning
-            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "iTreeClonesAllowed"))) = SootSaver
+            IniLine = "iTreeClonesAllowed=" & SaveTreeCloning
+            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "iTreeClonesAllowed"))) = IniLine
 
-            SootSaver = "bUseMyGamesDirectory=" & SaveINIDirectoryStandard
-            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "bUseMyGamesDirectory"))) = SootSaver
+            IniLine = "bUseMyGamesDirectory=" & SaveINIDirectoryStandard
+            HoldIniValue_arr(HoldIniIndex_arr(Array.IndexOf(SettingsEntrys_arr, "bUseMyGamesDirectory"))) = IniLine
 
 
             Dim SavePath As String
@@ -236,17 +236,17 @@ Partial Public Class MaskSettings
             IniReaderIndex = 0
             frmMain.SettingsClickCount = 0
 
-            ' The writer is flushed and closed before EndSub, because the rename there needs the
+            ' The writer is flushed and closed before SwapWrittenINI, because the rename there needs the
             ' finished file on disk with no handle still open.
             stream.Flush()
             stream.Close()
             stream.Dispose()
             Me.Hide()
-            ' DoOnce must be 1 before EndSub runs, because EndSub acts only then. It also stops
-            ' SettingsWriter from running again until EndSub has swapped the files and set it back
+            ' DoOnce must be 1 before SwapWrittenINI runs, because SwapWrittenINI acts only then. It also stops
+            ' SettingsWriter from running again until SwapWrittenINI has swapped the files and set it back
             ' to 0. If the swap conditions fail, DoOnce stays 1 and later calls here do nothing.
             DoOnce = 1
-            EndSub()
+            SwapWrittenINI()
         Else
         End If
 
@@ -256,7 +256,7 @@ Partial Public Class MaskSettings
     ''' Replaces Oblivion.ini with NehrimWrite.ini in IniPath and unlocks the tab control. Acts only
     ''' when DoOnce is 1.
     ''' </summary>
-    Private Sub EndSub()
+    Private Sub SwapWrittenINI()
 
         If DoOnce = 1 Then
             If My.Computer.FileSystem.FileExists(frmMain.LocalSettings & "LocalINI") = False Then
@@ -294,7 +294,7 @@ Partial Public Class MaskSettings
     ''' This handles Click, not CheckedChanged, so it runs only on a user click. Setting Checked in
     ''' code below does not call it again.
     ''' </summary>
-    Private Sub SettingsININehrimDirectoryRadioButton_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles SettingsININehrimDirectoryRadioButton.Click
+    Private Sub SettingsININehrimDirectoryRadioButton_Click(sender As System.Object, e As System.EventArgs) Handles SettingsININehrimDirectoryRadioButton.Click
 
         SettingsPath = System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
         IniPath = (SettingsPath & "/My Games/Oblivion/")
@@ -312,7 +312,7 @@ Partial Public Class MaskSettings
         End If
     End Sub
 
-    Private Sub SettingsINIStandardDirectoryRadioButton_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles SettingsINIStandardDirectoryRadioButton.Click
+    Private Sub SettingsINIStandardDirectoryRadioButton_Click(sender As System.Object, e As System.EventArgs) Handles SettingsINIStandardDirectoryRadioButton.Click
         SettingsPath = System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
         IniPath = (SettingsPath & "/My Games/Oblivion/")
         ' This mirrors the other handler. 10 asks before overwriting the Documents copy, and -10
@@ -333,8 +333,8 @@ Partial Public Class MaskSettings
     ''' </summary>
     Private Sub PreventDoubleSelectINIDirectory()
 
-        Dim udder As String
-        Dim poop As String
+        Dim NehrimDirectoryAnswer As String
+        Dim StandardDirectoryAnswer As String
 
         SettingsPath = System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
         IniPath = (SettingsPath & "/My Games/Oblivion/")
@@ -343,8 +343,8 @@ Partial Public Class MaskSettings
 
             ' MessageBox.Show returns a DialogResult. Stored in a String it reads "6" for Yes and
             ' "7" for No, which the comparisons below convert back.
-            udder = MessageBox.Show(frmMain.MsgSettingIniAlreadyThere, frmMain.MsgSettingIniAlreadyThereTitle, MessageBoxButtons.YesNo)
-            If udder = 6 Then
+            NehrimDirectoryAnswer = MessageBox.Show(frmMain.MsgSettingIniAlreadyThere, frmMain.MsgSettingIniAlreadyThereTitle, MessageBoxButtons.YesNo)
+            If NehrimDirectoryAnswer = DialogResult.Yes Then
                 'User clicked yes to replace document
                 My.Computer.FileSystem.DeleteFile("Oblivion.ini")
                 ' The local copy was deleted first because CopyFile without overwrite fails when
@@ -361,7 +361,7 @@ Partial Public Class MaskSettings
                 End If
 
                 Call INISwapDone()
-            ElseIf udder = 7 Then
+            ElseIf NehrimDirectoryAnswer = DialogResult.No Then
                 'User clicked no to replace document
                 SettingsINIStandardDirectoryRadioButton.Checked = False
                 SettingsININehrimDirectoryRadioButton.Checked = True
@@ -388,8 +388,8 @@ Partial Public Class MaskSettings
         ' At most one of these blocks acts per call, because INISwapDone and the No answer both
         ' set SettingsINIChangeVar to 0 first.
         If SettingsINIStandardDirectoryRadioButton.Checked = True And SettingsINIChangeVar = 10 Then 'Only when Button is Clicked
-            poop = MessageBox.Show(frmMain.MsgSettingIniAlreadyThere, frmMain.MsgSettingIniAlreadyThereTitle, MessageBoxButtons.YesNo)
-            If poop = 6 Then
+            StandardDirectoryAnswer = MessageBox.Show(frmMain.MsgSettingIniAlreadyThere, frmMain.MsgSettingIniAlreadyThereTitle, MessageBoxButtons.YesNo)
+            If StandardDirectoryAnswer = DialogResult.Yes Then
                 'User clicked yes to replace document
                 My.Computer.FileSystem.DeleteFile((IniPath & "Oblivion.ini"))
                 My.Computer.FileSystem.CopyFile(("Oblivion.ini"), (IniPath & "Oblivion.ini"))
@@ -401,7 +401,7 @@ Partial Public Class MaskSettings
                 End If
 
                 Call INISwapDone()
-            ElseIf poop = 7 Then
+            ElseIf StandardDirectoryAnswer = DialogResult.No Then
                 'User clicked no to replace document
                 SettingsINIStandardDirectoryRadioButton.Checked = True
                 SettingsININehrimDirectoryRadioButton.Checked = False

@@ -183,7 +183,7 @@ Public Class MaskVideo
     ''' text before the first space is taken as the video code; the array holds at most 60001 lines.
     ''' </summary>
     Private Sub VideoChoice()
-        Dim Zvalue(0) As Integer
+        Dim DrawnLines(0) As Integer
         Dim VidLinkName(60000) As String
         Dim ValueSplitEqual() As String
         Dim VidIndex As String = 0
@@ -219,19 +219,19 @@ Public Class MaskVideo
                 Dim rnd As System.Random = New System.Random
                 Dim ranValue As Int32
                 Dim i As Integer
-                For i = 0 To Zvalue.Length - 1
+                For i = 0 To DrawnLines.Length - 1
                     Do
                         ' The lower bound is 1 and the upper bound is exclusive, so the first line
-                        ' is never drawn: with 10 lines the pick is 1 to 9. Zvalue starts as {0},
+                        ' is never drawn: with 10 lines the pick is 1 to 9. DrawnLines starts as {0},
                         ' so the IndexOf check never rejects a value in this range.
                         ranValue = CInt(rnd.Next(1, VidIndex))
-                    Loop While Array.IndexOf(Zvalue, ranValue) > -1
-                    Zvalue(i) = ranValue
+                    Loop While Array.IndexOf(DrawnLines, ranValue) > -1
+                    DrawnLines(i) = ranValue
                 Next
-                VideoCode.Text = VidLinkName(Zvalue(0))
+                VideoCode.Text = VidLinkName(DrawnLines(0))
                 ' The pick is stored so Next and Previous step from it.
-                ReadNextPrevVidIndex = Zvalue(0)
-                frmMain.CurrentPlaying = frmMain.Vidurl + VidLinkName(Zvalue(0))
+                ReadNextPrevVidIndex = DrawnLines(0)
+                frmMain.CurrentPlaying = frmMain.Vidurl + VidLinkName(DrawnLines(0))
                 Once2 = 0
                 ReadVideoLine = 0
                 PlaySelectedVideo()

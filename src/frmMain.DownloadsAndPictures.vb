@@ -307,13 +307,13 @@ Partial Public Class frmMain
         Dim LocLine As Byte = 0
         Dim TotalLines(50) As String
         Dim line_fields(1) As String
-        Dim SplitTester As StreamReader
+        Dim InfollReader As StreamReader
 
-        SplitTester = New StreamReader(LocalSettings & NehrimInfollSur)
+        InfollReader = New StreamReader(LocalSettings & NehrimInfollSur)
 
-        While Not SplitTester.EndOfStream
+        While Not InfollReader.EndOfStream
 
-            CurrentLine = SplitTester.ReadLine()
+            CurrentLine = InfollReader.ReadLine()
             TotalLines(LocLine) = CurrentLine
             line_fields = CurrentLine.Split("=")
             LocalLines(LocLine) = line_fields(0)
@@ -321,7 +321,7 @@ Partial Public Class frmMain
 
         End While
 
-        SplitTester.Close()
+        InfollReader.Close()
 
         Dim indexFeat1 = Array.IndexOf(LocalLines, "feat1")
         On Error Resume Next : Feat1 = TotalLines(indexFeat1)

@@ -145,7 +145,7 @@ Partial Public Class frmMain
 #End Region
 #Region "Video section"
 
-    Private Sub ButtonTrailer_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ButtonVideos.Click
+    Private Sub ButtonVideos_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ButtonVideos.Click
         ' Runs on every click, whether the panel is being opened or closed.
         If MaskVideoMainForm.FlashPlayer1.IsPlayerInit Then MaskVideoMainForm.FlashPlayer1.PlayMovie(CurrentPlaying)
         VideoClickCount += CByte(1)
@@ -300,7 +300,7 @@ Partial Public Class frmMain
         End Select
 
     End Sub
-    Private Sub UpdateSymbol_MouseClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles UpdateSymbol.Click
+    Private Sub UpdateSymbol_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles UpdateSymbol.Click
         UpdateNoteClickCount += CByte(1)
         Call CountUpdateNoteClicks()
     End Sub
@@ -450,7 +450,7 @@ Partial Public Class frmMain
         Dim d As StreamWriter 'Die Plugin Datei
         Dim f As StreamReader 'Die Plugin Datei vorher auslesen
         Dim g As String()
-        Dim DF As StreamReader 'Liste aller aktuell vorhandenen Daten Dateien 
+        Dim PluginsReader As StreamReader 'Liste aller aktuell vorhandenen Daten Dateien 
         Dim z As String() 'Aktuell vorhandene Datein für die zweite Liste
         Dim CheckDoubleFiles As Integer
 
@@ -505,21 +505,21 @@ Partial Public Class frmMain
                 ' Holds at most 501 names (indices 0 to 500), from the plugins file and Data
                 ' together; more raise an index error.
                 g = New String(500) {}
-                DF = File.OpenText(Plugins_txt_Path)
-                While DF.EndOfStream = False
+                PluginsReader = File.OpenText(Plugins_txt_Path)
+                While PluginsReader.EndOfStream = False
                     ' Every line after the header becomes an entry, including blank or comment
                     ' lines that follow the first plugin.
                     If DataFileCounter < ca Then
-                        DF.ReadLine()
+                        PluginsReader.ReadLine()
                         DataFileCounter += CByte(1)
                     ElseIf DataFileCounter >= ca Then
                         ' b is a shared field and is expected to be 0 here; it is reset after the
                         ' list is built and after saving.
-                        g(b) = DF.ReadLine()
+                        g(b) = PluginsReader.ReadLine()
                         b += 1
                     End If
                 End While
-                DF.Close()
+                PluginsReader.Close()
                 ' y starts as the count of names from the plugins file and grows as Data files are
                 ' appended; b keeps the first count for the check marks.
                 y = b 'Anzahl der Dateinen, um statt b y zu verwenden und x als counter
@@ -564,7 +564,7 @@ Partial Public Class frmMain
     End Sub
 #End Region
 #Region "Data Files Pfeiltasten"
-    Private Sub ListIndex_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckboxSpieldateien.SelectedIndexChanged
+    Private Sub CheckboxSpieldateien_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckboxSpieldateien.SelectedIndexChanged
         ListIndex.Enabled = CBool(1)
         ' Shows the 0-based index of the selected entry.
         ListIndex.Text = CStr(CheckboxSpieldateien.SelectedIndex)
@@ -629,19 +629,19 @@ Partial Public Class frmMain
 #End Region
 #Region "Code to move the form window"
 
-    Private Sub OnMouseDown(ByVal Sender As Object, ByVal e As MouseEventArgs) Handles Me.MouseDown
+    Private Sub frmMain_MouseDown(ByVal Sender As Object, ByVal e As MouseEventArgs) Handles Me.MouseDown
         MouseButton = e.Button
         ' The cursor offset inside the form at the press is kept so the form does not jump to the
         ' cursor while dragging.
         CurrentPosition.X = e.X : CurrentPosition.Y = e.Y
     End Sub
 
-    Private Sub OnMouseUp(ByVal Sender As Object, ByVal e As MouseEventArgs) Handles Me.MouseUp
+    Private Sub frmMain_MouseUp(ByVal Sender As Object, ByVal e As MouseEventArgs) Handles Me.MouseUp
         MouseButton = MouseButtons.None
 
     End Sub
 
-    Private Sub OnMouseMove(ByVal Sender As Object, ByVal e As MouseEventArgs) Handles Me.MouseMove
+    Private Sub frmMain_MouseMove(ByVal Sender As Object, ByVal e As MouseEventArgs) Handles Me.MouseMove
         Dim y As Integer
         Dim x As Integer
         Dim WorkingArea As Rectangle
