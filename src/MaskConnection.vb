@@ -143,7 +143,7 @@ errhandler:
         End If
         Dim Server1AvailableStateCheck As Double
         Server1AvailableStateCheck = My.Computer.FileSystem.ReadAllText(frmMain.LocalSettings & frmMain.Server1AvailableTxt)
-        If Server1AvailableStateCheck = CDbl(1) Then
+        If Server1AvailableStateCheck = 1 Then
             frmMain.Server1AvailableState = 1
         Else
             On Error GoTo 0
@@ -169,7 +169,7 @@ errhandler:
         End If
         Dim Server2AvailableStateCheck As Double
         Server2AvailableStateCheck = My.Computer.FileSystem.ReadAllText(frmMain.LocalSettings & frmMain.Server2AvailableTxt)
-        If Server2AvailableStateCheck = CDbl(1) Then
+        If Server2AvailableStateCheck = 1 Then
             frmMain.Server2AvailableState = 1
         Else
             On Error GoTo 0
@@ -196,7 +196,7 @@ errhandler:
         End If
         Dim Server3AvailableStateCheck As Double
         Server3AvailableStateCheck = My.Computer.FileSystem.ReadAllText(frmMain.LocalSettings & frmMain.Server3AvailableTxt)
-        If Server3AvailableStateCheck = CDbl(1) Then
+        If Server3AvailableStateCheck = 1 Then
             frmMain.Server3AvailableState = 1
         Else
             On Error GoTo 0
@@ -328,7 +328,7 @@ errhandler:
         If frmMain.NetState = 4 And e.Error Is Nothing Then
             Dim OnlineVersionCheck As String
             ' A line break after the version is not part of it.
-            OnlineVersionCheck = Convert.ToString(My.Computer.FileSystem.ReadAllText(frmMain.LocalSettings & frmMain.NehrimVersionTxt)).Trim()
+            OnlineVersionCheck = My.Computer.FileSystem.ReadAllText(frmMain.LocalSettings & frmMain.NehrimVersionTxt).Trim()
             frmMain.StartInfollReader()
             If OnlineVersionCheck = Application.ProductVersion Then
                 frmMain.ButtonUpdate.Enabled = False

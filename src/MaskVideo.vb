@@ -224,7 +224,7 @@ Public Class MaskVideo
                         ' The lower bound is 1 and the upper bound is exclusive, so the first line
                         ' is never drawn: with 10 lines the pick is 1 to 9. DrawnLines starts as {0},
                         ' so the IndexOf check never rejects a value in this range.
-                        ranValue = CInt(rnd.Next(1, VidIndex))
+                        ranValue = rnd.Next(1, VidIndex)
                     Loop While Array.IndexOf(DrawnLines, ranValue) > -1
                     DrawnLines(i) = ranValue
                 Next

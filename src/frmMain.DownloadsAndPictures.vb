@@ -498,8 +498,8 @@ Partial Public Class frmMain
 
         If WorkOnPics = 1 Then
 
-            Dim target As New Uri(PicSource & "lc_0" & CStr(PicCounter) & ".png")
-            Dim dest As String = LocalSettings & LocalCLPicFolder & "lc_0" & CStr(PicCounter) & ".png"
+            Dim target As New Uri(PicSource & "lc_0" & PicCounter & ".png")
+            Dim dest As String = LocalSettings & LocalCLPicFolder & "lc_0" & PicCounter & ".png"
 
             Try
 

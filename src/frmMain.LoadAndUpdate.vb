@@ -289,10 +289,10 @@ Partial Public Class frmMain
 
             'Neustes Update laden
             If (My.Computer.FileSystem.FileExists(LocalSettings & NehrimVersionTxt)) = True Then
-                newversion = Convert.ToString(My.Computer.FileSystem.ReadAllText(LocalSettings & NehrimVersionTxt)).Trim()
+                newversion = My.Computer.FileSystem.ReadAllText(LocalSettings & NehrimVersionTxt).Trim()
             Else
                 My.Computer.Network.DownloadFile(ServerBaseFolder & NehrimVersionTxt, LocalSettings & NehrimVersionTxt)
-                newversion = Convert.ToString(My.Computer.FileSystem.ReadAllText(LocalSettings & NehrimVersionTxt)).Trim()
+                newversion = My.Computer.FileSystem.ReadAllText(LocalSettings & NehrimVersionTxt).Trim()
             End If
             'Kein Update möglich
             If newversion = Application.ProductVersion Then
@@ -301,7 +301,7 @@ Partial Public Class frmMain
                 ServerStatusState.Image = My.Resources.LauncherUpdateStateOnline
                 'Update Möglich
             ElseIf New Version(newversion) > New Version(Application.ProductVersion) Then
-                Dim newversion As String = Convert.ToString(My.Computer.FileSystem.ReadAllText(LocalSettings & NehrimVersionTxt)).Trim()
+                Dim newversion As String = My.Computer.FileSystem.ReadAllText(LocalSettings & NehrimVersionTxt).Trim()
                 NehrimUpdateFile = NehrimUpdateFile & "_" & newversion & "_" & Language & ".exe"
 
 

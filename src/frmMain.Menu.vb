@@ -46,9 +46,9 @@ Partial Public Class frmMain
 #Region "Updates mit dem Netzwerk"
 
     Private Sub UpdateDetails_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles UpdateDetails.Click
-        ConnectionClickCount += CByte(1)
+        ConnectionClickCount += 1
         Call CountUpdateStatusClicks()
-        If ConnectionClickCount > 1 Then ConnectionClickCount = CByte(0)
+        If ConnectionClickCount > 1 Then ConnectionClickCount = 0
         Call CountUpdateStatusClicks()
     End Sub
 
@@ -68,15 +68,15 @@ Partial Public Class frmMain
                 MaskModsMainForm.Hide()
                 MaskSettingsMainForm.Hide()
                 MaskVideoMainForm.Hide()
-                ModClickCount = CByte(0)
-                SettingsClickCount = CByte(0)
-                VideoClickCount = CByte(0)
+                ModClickCount = 0
+                SettingsClickCount = 0
+                VideoClickCount = 0
             Case 2
                 ShowNoteMod.Visible = 0
                 ShowNoteVideo.Visible = 0
                 UpdateDetails.Text = "▲"
                 MaskConnectionMainForm.Hide()
-                ConnectionClickCount = CByte(0)
+                ConnectionClickCount = 0
         End Select
     End Sub
 #End Region
@@ -84,12 +84,12 @@ Partial Public Class frmMain
 
 
     Private Sub ButtonMods_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ButtonMods.Click
-        ModClickCount += CByte(1)
+        ModClickCount += 1
         ' Cycle: 0 to 1 opens the panel; 1 to 2 runs Case 2, which closes it and sets the count
         ' back to 0. The second call therefore only acts after an opening, where it runs Case 1
         ' again. The connection, video and settings handlers follow the same cycle.
         Call CountModClicks()
-        If ModClickCount > 1 Then ModClickCount = CByte(0)
+        If ModClickCount > 1 Then ModClickCount = 0
         Call CountModClicks()
     End Sub
 
@@ -104,7 +104,7 @@ Partial Public Class frmMain
                 If (ServerVersion < ServerVersionMaskMods) Then
                     If ModClickStartForm = 0 Then
                         MaskModsMainForm.MaskMods_Load()
-                        ModClickStartForm = CByte(1)
+                        ModClickStartForm = 1
                     End If
                 Else
                     MaskModsMainForm.MaskMods_Load()
@@ -129,9 +129,9 @@ Partial Public Class frmMain
                 MaskConnectionMainForm.Hide()
                 ' Opening one panel sets the other panels' counts to 0, so the next click on any
                 ' of their buttons opens rather than closes.
-                VideoClickCount = CByte(0)
-                SettingsClickCount = CByte(0)
-                ConnectionClickCount = CByte(0)
+                VideoClickCount = 0
+                SettingsClickCount = 0
+                ConnectionClickCount = 0
                 UpdateDetails.Text = "▲"
             Case 2
 
@@ -139,7 +139,7 @@ Partial Public Class frmMain
                 ShowNoteMod.Visible = 0
                 If Me.MaskModsMainForm.ModInfoTextExpand = 1 Then ModAwardPanel.Size = New System.Drawing.Size(196, 13)
                 MaskModsMainForm.Hide()
-                ModClickCount = CByte(0)
+                ModClickCount = 0
         End Select
     End Sub
 #End Region
@@ -148,9 +148,9 @@ Partial Public Class frmMain
     Private Sub ButtonVideos_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ButtonVideos.Click
         ' Runs on every click, whether the panel is being opened or closed.
         If MaskVideoMainForm.FlashPlayer1.IsPlayerInit Then MaskVideoMainForm.FlashPlayer1.PlayMovie(CurrentPlaying)
-        VideoClickCount += CByte(1)
+        VideoClickCount += 1
         Call CountVideoClicks()
-        If VideoClickCount > 1 Then VideoClickCount = CByte(0)
+        If VideoClickCount > 1 Then VideoClickCount = 0
         Call CountVideoClicks()
     End Sub
 
@@ -175,16 +175,16 @@ Partial Public Class frmMain
                 MaskModsMainForm.Hide()
                 MaskSettingsMainForm.Hide()
                 MaskConnectionMainForm.Hide()
-                ModClickCount = CByte(0)
-                SettingsClickCount = CByte(0)
-                ConnectionClickCount = CByte(0)
+                ModClickCount = 0
+                SettingsClickCount = 0
+                ConnectionClickCount = 0
                 UpdateDetails.Text = "▲"
 
             Case 2
-                ShowNoteVideo.Visible = CByte(0)
-                ShowNoteMod.Visible = CByte(0)
+                ShowNoteVideo.Visible = False
+                ShowNoteMod.Visible = False
                 MaskVideoMainForm.Hide()
-                VideoClickCount = CByte(0)
+                VideoClickCount = 0
         End Select
     End Sub
 #End Region
@@ -192,9 +192,9 @@ Partial Public Class frmMain
     Private Sub ButtonSettings_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ButtonSettings.Click
         My.Computer.Audio.Play(My.Resources.SoundDataFiles01, AudioPlayMode.Background)
 
-        SettingsClickCount += CByte(1)
+        SettingsClickCount += 1
         Call CountSettingsClicks()
-        If SettingsClickCount > 1 Then SettingsClickCount = CByte(0)
+        If SettingsClickCount > 1 Then SettingsClickCount = 0
         Call CountSettingsClicks()
     End Sub
 
@@ -202,8 +202,8 @@ Partial Public Class frmMain
         On Error Resume Next
         Select Case SettingsClickCount
             Case 1
-                ShowNoteVideo.Visible = CByte(0)
-                ShowNoteMod.Visible = CByte(0)
+                ShowNoteVideo.Visible = False
+                ShowNoteMod.Visible = False
                 MaskSettingsMainForm.MaskSettings_Load()
 
                 MaskSettingsMainForm.Show()
@@ -213,16 +213,16 @@ Partial Public Class frmMain
                 MaskModsMainForm.Hide()
                 MaskVideoMainForm.Hide()
                 MaskConnectionMainForm.Hide()
-                ModClickCount = CByte(0)
-                VideoClickCount = CByte(0)
-                ConnectionClickCount = CByte(0)
+                ModClickCount = 0
+                VideoClickCount = 0
+                ConnectionClickCount = 0
 
                 UpdateDetails.Text = "▲"
             Case 2
-                ShowNoteVideo.Visible = CByte(0)
-                ShowNoteMod.Visible = CByte(0)
+                ShowNoteVideo.Visible = False
+                ShowNoteMod.Visible = False
                 MaskSettingsMainForm.Hide()
-                SettingsClickCount = CByte(0)
+                SettingsClickCount = 0
         End Select
 
     End Sub
@@ -256,7 +256,7 @@ Partial Public Class frmMain
         ' to 2, which closes them and resets it to 0.
         If UpdateNoteClickCount = 0 Then
             UpdateSymbol.Image = My.Resources.PicUpdateOver
-            UpdateNoteClickCount += CByte(1)
+            UpdateNoteClickCount += 1
             Call CountUpdateNoteClicks()
         End If
     End Sub
@@ -275,7 +275,7 @@ Partial Public Class frmMain
     Private Sub UpdateSymbol_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs) Handles UpdateSymbol.MouseHover
         If UpdateNoteClickCount = 0 Then
             UpdateSymbol.Image = My.Resources.PicUpdateOver
-            UpdateNoteClickCount += CByte(1)
+            UpdateNoteClickCount += 1
             Call CountUpdateNoteClicks()
         End If
     End Sub
@@ -294,19 +294,19 @@ Partial Public Class frmMain
             Case 2
 
                 UpdateMask.Image = My.Resources.UpdatePicMaskClosed
-                UpdateChanges.Visible = CByte(0)
-                ButtonUpdateManual.Visible = CByte(0)
-                UpdateNoteClickCount = CByte(0)
+                UpdateChanges.Visible = False
+                ButtonUpdateManual.Visible = False
+                UpdateNoteClickCount = 0
         End Select
 
     End Sub
     Private Sub UpdateSymbol_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles UpdateSymbol.Click
-        UpdateNoteClickCount += CByte(1)
+        UpdateNoteClickCount += 1
         Call CountUpdateNoteClicks()
     End Sub
 
     Private Sub UpdateNote_MouseClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles UpdateNote.MouseClick
-        UpdateNoteClickCount += CByte(1)
+        UpdateNoteClickCount += 1
         Call CountUpdateNoteClicks()
     End Sub
 
@@ -432,7 +432,7 @@ Partial Public Class frmMain
         End While
 
         ' ButtonSpielDateien_Click uses b as its index from 0, so it must be reset here.
-        b = CByte(0)
+        b = 0
 
         g.Close()
 
@@ -470,7 +470,7 @@ Partial Public Class frmMain
             If My.Computer.FileSystem.FileExists(Plugins_txt_Path) = True Then
                 ' CheckData 1 means the plugins file exists; a missing file is first created
                 ' holding only the header.
-                CheckData = CByte(1)
+                CheckData = 1
             Else
                 d = New StreamWriter(Plugins_txt_Path)
                 d.WriteLine("# This file is used to tell Oblivion which data files to load.")
@@ -478,7 +478,7 @@ Partial Public Class frmMain
                 d.WriteLine("# you want.  Please do not modify this file.")
                 d.WriteLine("")
                 d.Close()
-                CheckData = CByte(1)
+                CheckData = 1
             End If
 
             a = 0
@@ -497,11 +497,11 @@ Partial Public Class frmMain
                 ' Taking back the plugin line leaves the number of header lines to skip, 4 in the
                 ' example. If no line contains ".es", every line read is skipped and only Data
                 ' files are listed.
-                If a.Contains(".es") Then ca -= 1 : f.Close() : CheckData = CByte(2) Else f.Close() : CheckData = CByte(2)
+                If a.Contains(".es") Then ca -= 1 : f.Close() : CheckData = 2 Else f.Close() : CheckData = 2
             End If
 
             If CheckData = 2 Then
-                DataFileCounter = CByte(0)
+                DataFileCounter = 0
                 ' Holds at most 501 names (indices 0 to 500), from the plugins file and Data
                 ' together; more raise an index error.
                 g = New String(500) {}
@@ -511,7 +511,7 @@ Partial Public Class frmMain
                     ' lines that follow the first plugin.
                     If DataFileCounter < ca Then
                         PluginsReader.ReadLine()
-                        DataFileCounter += CByte(1)
+                        DataFileCounter += 1
                     ElseIf DataFileCounter >= ca Then
                         ' b is a shared field and is expected to be 0 here; it is reset after the
                         ' list is built and after saving.
@@ -531,13 +531,13 @@ Partial Public Class frmMain
                     While x < y
                         ' String.Compare is case-sensitive here, so a file whose name differs from
                         ' a listed entry only in case is added again.
-                        If 0 = String.Compare(g(x), Path.GetFileName(ESM_ESP_Path)) Then CheckDoubleFiles = CByte(1)
+                        If 0 = String.Compare(g(x), Path.GetFileName(ESM_ESP_Path)) Then CheckDoubleFiles = 1
                         x += 1
                     End While
                     ' Files already named in the plugins file keep their saved position; others go
                     ' to the end in the order GetFiles returns them. The check runs against y, so
                     ' names appended earlier in this loop count too.
-                    If CheckDoubleFiles = CByte(1) Then CheckDoubleFiles = CByte(0) Else g(y) = Path.GetFileName(ESM_ESP_Path) : y += 1
+                    If CheckDoubleFiles = 1 Then CheckDoubleFiles = 0 Else g(y) = Path.GetFileName(ESM_ESP_Path) : y += 1
                     'doppelte Einträge ausschließen
 
                     x = 0
@@ -555,7 +555,7 @@ Partial Public Class frmMain
                 x = 0
                 y = 0
                 b = 0
-                CheckData = CByte(2)
+                CheckData = 2
             End If
         Else
             MsgBox(MsgNoDataFolderNote)
@@ -569,7 +569,7 @@ Partial Public Class frmMain
         ' Shows the 0-based index of the selected entry.
         ListIndex.Text = CStr(CheckboxSpieldateien.SelectedIndex)
         ButtonListDown.Enabled = CBool(1)
-        ButtonListUp.Enabled = CByte(1)
+        ButtonListUp.Enabled = True
     End Sub
 
     Private Sub ButtonListDown_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ButtonListDown.Click
@@ -695,15 +695,15 @@ Partial Public Class frmMain
 
             ModAwardLink.Visible = CBool(1)
             ModAwardLink.Refresh()
-            ShowNoteVideo.Visible = CByte(0)
-            ShowNoteMod.Visible = CByte(0)
-            HeaderImage.Visible = CByte(1)
+            ShowNoteVideo.Visible = False
+            ShowNoteMod.Visible = False
+            HeaderImage.Visible = True
             HeaderImage.Image = My.Resources.NehrimLauncherBigImageMask01Idle
-            UpdateSymbol.Visible = CByte(0)
-            UpdateMask.Visible = CByte(0)
-            UpdateNote.Visible = CByte(0)
-            ButtonUpdateManual.Visible = CByte(0)
-            ButtonUpdateManual.Visible = CByte(0)
+            UpdateSymbol.Visible = False
+            UpdateMask.Visible = False
+            UpdateNote.Visible = False
+            ButtonUpdateManual.Visible = False
+            ButtonUpdateManual.Visible = False
             ' Each Refresh repaints at once, because the start sound below blocks the UI thread
             ' until it ends.
             HeaderImage.Refresh()
@@ -720,7 +720,7 @@ Partial Public Class frmMain
             ButtonExitLauncher.Enabled = False
             ButtonExitLauncher.Refresh()
             UpdateDetails.Enabled = False
-            StartNehrim = CByte(1)
+            StartNehrim = 1
         Else
             MsgBox(MsgNehrimStartNoExeFound)
         End If

@@ -58,7 +58,7 @@ Partial Public Class frmMain
     Public LanguageLC As String = LCase(Language)
     '
     ' Language INI Info
-    Public LanguageINIInfo As String = CStr(0)
+    Public LanguageINIInfo As String = "0"
     '
     ' Launcher name
     Public LauncherName As String = "Nehrim Launcher " + Language
