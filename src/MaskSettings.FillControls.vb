@@ -102,10 +102,10 @@ Partial Public Class MaskSettings
                     SettingsOBSELabel.Text = frmMain.MsgSettingsOBSEDeactivatedLabel
                     ' CheckState 0 is CheckState.Unchecked and 1 is CheckState.Checked. The same
                     ' values are used for every checkbox in this method.
-                    SettingsOBSECheckBox.CheckState = 0
+                    SettingsOBSECheckBox.CheckState = CheckState.Unchecked
                 Else
                     SettingsOBSELabel.Text = frmMain.MsgSettingsOBSEActiveLabel
-                    SettingsOBSECheckBox.CheckState = 1
+                    SettingsOBSECheckBox.CheckState = CheckState.Checked
                 End If
 
             Else
@@ -136,7 +136,7 @@ Partial Public Class MaskSettings
 
             If (InteriorCellBuffer = 3) = True Or 2 Or 1 Or 0 Or 0 Then
 
-                SettingsOptimizeRAMCheckBox.CheckState = 0
+                SettingsOptimizeRAMCheckBox.CheckState = CheckState.Unchecked
                 TrackBarMemoryLabel01.Enabled = False
                 TrackBarMemoryLabel02.Enabled = False
                 TrackBarMemoryLabel03.Enabled = False
@@ -149,22 +149,22 @@ Partial Public Class MaskSettings
             ' The cell buffer sizes 4, 6, 9 and 12 tick the RAM box and select trackbar stops 0 to
             ' 3. Any other size leaves the box and trackbar as the block above set them.
             If InteriorCellBuffer = 4 = True Then
-                SettingsOptimizeRAMCheckBox.CheckState = 1
+                SettingsOptimizeRAMCheckBox.CheckState = CheckState.Checked
                 SettingsOptimizeTrackBarMemory.Value = 0
             End If
 
             If InteriorCellBuffer = 6 = True Then
-                SettingsOptimizeRAMCheckBox.CheckState = 1
+                SettingsOptimizeRAMCheckBox.CheckState = CheckState.Checked
                 SettingsOptimizeTrackBarMemory.Value = 1
             End If
 
             If InteriorCellBuffer = 9 = True Then
-                SettingsOptimizeRAMCheckBox.CheckState = 1
+                SettingsOptimizeRAMCheckBox.CheckState = CheckState.Checked
                 SettingsOptimizeTrackBarMemory.Value = 2
             End If
 
             If InteriorCellBuffer = 12 = True Then
-                SettingsOptimizeRAMCheckBox.CheckState = 1
+                SettingsOptimizeRAMCheckBox.CheckState = CheckState.Checked
                 SettingsOptimizeTrackBarMemory.Value = 3
             End If
 
@@ -181,7 +181,7 @@ Partial Public Class MaskSettings
             ' and disabled whatever iThreads holds.
             If SelSeMultithre > 0 Then
 
-                SettingsOptimizeMultithreadingCheckBox.CheckState = 1
+                SettingsOptimizeMultithreadingCheckBox.CheckState = CheckState.Checked
                 SettingsOptimizeCPUCheckBox.Enabled = True
 
                 'SelSeCore BEGIN
@@ -193,14 +193,14 @@ Partial Public Class MaskSettings
 
                 ' A thread count of 10 or more ticks the CPU box, so 10 ticks it and 9 does not.
                 If SelSeCore >= 10 Then
-                    SettingsOptimizeCPUCheckBox.CheckState = 1
+                    SettingsOptimizeCPUCheckBox.CheckState = CheckState.Checked
                 Else
-                    SettingsOptimizeCPUCheckBox.CheckState = 0
+                    SettingsOptimizeCPUCheckBox.CheckState = CheckState.Unchecked
                 End If
 
             Else
-                SettingsOptimizeMultithreadingCheckBox.CheckState = 0
-                SettingsOptimizeCPUCheckBox.CheckState = 0
+                SettingsOptimizeMultithreadingCheckBox.CheckState = CheckState.Unchecked
+                SettingsOptimizeCPUCheckBox.CheckState = CheckState.Unchecked
                 SettingsOptimizeCPUCheckBox.Enabled = False
             End If
 
@@ -242,9 +242,9 @@ Partial Public Class MaskSettings
             SelSeLodLand = SelSeLodLand.Replace("=", "")
 
             If SelSeLodLand > 0 Then
-                SettingsLodLandCheckBox.CheckState = 1
+                SettingsLodLandCheckBox.CheckState = CheckState.Checked
             ElseIf SelSeLodLand = 0 Then
-                SettingsLodLandCheckBox.CheckState = 0
+                SettingsLodLandCheckBox.CheckState = CheckState.Unchecked
             End If
 
             Dim SelSeLodBuildings As String
@@ -254,9 +254,9 @@ Partial Public Class MaskSettings
             SelSeLodBuildings = SelSeLodBuildings.Replace("=", "")
 
             If SelSeLodBuildings > 0 Then
-                SettingsLodBuildingsCheckBox.CheckState = 1
+                SettingsLodBuildingsCheckBox.CheckState = CheckState.Checked
             ElseIf SelSeLodBuildings = 0 Then
-                SettingsLodBuildingsCheckBox.CheckState = 0
+                SettingsLodBuildingsCheckBox.CheckState = CheckState.Unchecked
             End If
 
             Dim SelSeLodTrees As String
@@ -266,9 +266,9 @@ Partial Public Class MaskSettings
             SelSeLodTrees = SelSeLodTrees.Replace("=", "")
 
             If SelSeLodTrees > 0 Then
-                SettingsLodTreesCheckBox.CheckState = 1
+                SettingsLodTreesCheckBox.CheckState = CheckState.Checked
             ElseIf SelSeLodTrees = 0 Then
-                SettingsLodTreesCheckBox.CheckState = 0
+                SettingsLodTreesCheckBox.CheckState = CheckState.Unchecked
             End If
 
             'SELECT SETTINGS BEGIN
@@ -281,11 +281,11 @@ Partial Public Class MaskSettings
             ' Screenshots off also disables the index label and box, so the index read below is
             ' shown but cannot be edited.
             If SelectSettingsScreenshots > 0 Then
-                SettingsScreenshotsCheckBox.CheckState = 1
+                SettingsScreenshotsCheckBox.CheckState = CheckState.Checked
                 SettingsScreenshotsLabel.Enabled = True
                 SettingsScreenshotsIndexBox.Enabled = True
             ElseIf SelectSettingsScreenshots = 0 Then
-                SettingsScreenshotsCheckBox.CheckState = 0
+                SettingsScreenshotsCheckBox.CheckState = CheckState.Unchecked
                 SettingsScreenshotsLabel.Enabled = False
                 SettingsScreenshotsIndexBox.Enabled = False
             End If
@@ -319,12 +319,12 @@ Partial Public Class MaskSettings
             ' block runs before the bUseWaterReflectionsMisc block, which then sets that box's
             ' CheckState from its own key.
             If SelectSettingsReflectionWaterCheckBox > 0 Then
-                SettingsReflectionWaterCheckBox.CheckState = 1
+                SettingsReflectionWaterCheckBox.CheckState = CheckState.Checked
                 SettingsExtraWaterCheckBox.Enabled = True
             Else
-                SettingsReflectionWaterCheckBox.CheckState = 0
+                SettingsReflectionWaterCheckBox.CheckState = CheckState.Unchecked
                 SettingsExtraWaterCheckBox.Enabled = False
-                SettingsExtraWaterCheckBox.CheckState = 0
+                SettingsExtraWaterCheckBox.CheckState = CheckState.Unchecked
             End If
             'SELECT bUseWaterReflections END
 
@@ -336,9 +336,9 @@ Partial Public Class MaskSettings
             SelectSettingsExtraWaterCheckBox = SelectSettingsExtraWaterCheckBox.Replace("=", "")
 
             If SelectSettingsExtraWaterCheckBox > 0 Then
-                SettingsExtraWaterCheckBox.CheckState = 1
+                SettingsExtraWaterCheckBox.CheckState = CheckState.Checked
             Else
-                SettingsExtraWaterCheckBox.CheckState = 0
+                SettingsExtraWaterCheckBox.CheckState = CheckState.Unchecked
             End If
             'SELECT bUseWaterReflectionsMisc END
 
@@ -351,9 +351,9 @@ Partial Public Class MaskSettings
             SelectSettingsReflectionWindowsCheckBox = SelectSettingsReflectionWindowsCheckBox.Replace("=", "")
 
             If SelectSettingsReflectionWindowsCheckBox > 0 Then
-                SettingsReflectionWindowsCheckBox.CheckState = 1
+                SettingsReflectionWindowsCheckBox.CheckState = CheckState.Checked
             Else
-                SettingsReflectionWindowsCheckBox.CheckState = 0
+                SettingsReflectionWindowsCheckBox.CheckState = CheckState.Unchecked
             End If
             'SELECT bDynamicWindowReflections END
 
@@ -365,9 +365,9 @@ Partial Public Class MaskSettings
             SelectSettingsOptimizeHDDCheckBox = SelectSettingsOptimizeHDDCheckBox.Replace("=", "")
 
             If SelectSettingsOptimizeHDDCheckBox > 0 Then
-                SettingsOptimizeHDDCheckBox.CheckState = 1
+                SettingsOptimizeHDDCheckBox.CheckState = CheckState.Checked
             Else
-                SettingsOptimizeHDDCheckBox.CheckState = 0
+                SettingsOptimizeHDDCheckBox.CheckState = CheckState.Unchecked
             End If
             'SELECT bUseHardDriveCache END
 
@@ -384,9 +384,9 @@ Partial Public Class MaskSettings
             SelectSettingsExtraBloodCheckBox = SelectSettingsExtraBloodCheckBox.Replace(".0000", "")
 
             If SelectSettingsExtraBloodCheckBox > 10 Then
-                SettingsExtraBloodCheckBox.CheckState = 1
+                SettingsExtraBloodCheckBox.CheckState = CheckState.Checked
             Else
-                SettingsExtraBloodCheckBox.CheckState = 0
+                SettingsExtraBloodCheckBox.CheckState = CheckState.Unchecked
             End If
             'SELECT SettingsExtraBloodCheckBox END
 
@@ -402,9 +402,9 @@ Partial Public Class MaskSettings
             SelectSettingsExtraGrassCheckBox = SelectSettingsExtraGrassCheckBox.Replace(".0000", "")
 
             If SelectSettingsExtraGrassCheckBox > 3000 Then
-                SettingsExtraGrassCheckBox.CheckState = 1
+                SettingsExtraGrassCheckBox.CheckState = CheckState.Checked
             Else
-                SettingsExtraGrassCheckBox.CheckState = 0
+                SettingsExtraGrassCheckBox.CheckState = CheckState.Unchecked
             End If
             'SELECT SettingsExtraGrassCheckBox END
 
@@ -448,9 +448,9 @@ Partial Public Class MaskSettings
             SELECTbBackgroundLoadLipFiles = SELECTbBackgroundLoadLipFiles.Replace("=", "")
 
             If SELECTbBackgroundLoadLipFiles > 0 Then
-                SettingsOptimize02BackgroundloadingCheckBox.CheckState = 1
+                SettingsOptimize02BackgroundloadingCheckBox.CheckState = CheckState.Checked
             Else
-                SettingsOptimize02BackgroundloadingCheckBox.CheckState = 0
+                SettingsOptimize02BackgroundloadingCheckBox.CheckState = CheckState.Unchecked
             End If
             'SELECT bBackgroundLoadLipFiles END
 
@@ -462,9 +462,9 @@ Partial Public Class MaskSettings
             SELECTiTreeClonesAllowed = SELECTiTreeClonesAllowed.Replace("=", "")
 
             If SELECTiTreeClonesAllowed > 0 Then
-                SettingsOptimize02TreeCloningCheckBox.CheckState = 1
+                SettingsOptimize02TreeCloningCheckBox.CheckState = CheckState.Checked
             Else
-                SettingsOptimize02TreeCloningCheckBox.CheckState = 0
+                SettingsOptimize02TreeCloningCheckBox.CheckState = CheckState.Unchecked
             End If
             'SELECT iTreeClonesAllowed END
 
@@ -493,9 +493,9 @@ Partial Public Class MaskSettings
             SELECTbActorSelfShadowing = SELECTbActorSelfShadowing.Replace("=", "")
 
             If SELECTbActorSelfShadowing > 0 Then
-                SettingsShadowBodysCheckBox.CheckState = 1
+                SettingsShadowBodysCheckBox.CheckState = CheckState.Checked
             Else
-                SettingsShadowBodysCheckBox.CheckState = 0
+                SettingsShadowBodysCheckBox.CheckState = CheckState.Unchecked
             End If
             'SELECT bActorSelfShadowing END
 
@@ -507,9 +507,9 @@ Partial Public Class MaskSettings
             SELECTbEquippedTorchesCastShadows = SELECTbEquippedTorchesCastShadows.Replace("=", "")
 
             If SELECTbEquippedTorchesCastShadows > 0 Then
-                SettingsShadowTorchCheckBox.CheckState = 1
+                SettingsShadowTorchCheckBox.CheckState = CheckState.Checked
             Else
-                SettingsShadowTorchCheckBox.CheckState = 0
+                SettingsShadowTorchCheckBox.CheckState = CheckState.Unchecked
             End If
             'SELECT bEquippedTorchesCastShadows END
 
@@ -522,13 +522,13 @@ Partial Public Class MaskSettings
 
             If (SELECTiShadowMapResolution = 256) = True Or 0 Or 0 Then
 
-                SettingsShadowSoftActorsCheckBox.CheckState = 0
+                SettingsShadowSoftActorsCheckBox.CheckState = CheckState.Unchecked
             End If
 
             ' The shadow map sizes 512, 1024 and 2048 map to trackbar stops 1, 2 and 3. Each of
             ' them enables all the resolution and softness labels together with the trackbar.
             If SELECTiShadowMapResolution = 512 = True Then
-                SettingsShadowSoftActorsCheckBox.CheckState = 1
+                SettingsShadowSoftActorsCheckBox.CheckState = CheckState.Checked
                 SettingsShadowSoftTrackBar.Value = 1
                 TrackBarShadowSoft10.Enabled = True
                 TrackBarShadowSoft5.Enabled = True
@@ -542,7 +542,7 @@ Partial Public Class MaskSettings
             End If
 
             If SELECTiShadowMapResolution = 1024 = True Then
-                SettingsShadowSoftActorsCheckBox.CheckState = 1
+                SettingsShadowSoftActorsCheckBox.CheckState = CheckState.Checked
                 SettingsShadowSoftTrackBar.Value = 2
                 TrackBarShadowSoft10.Enabled = True
                 TrackBarShadowSoft5.Enabled = True
@@ -556,7 +556,7 @@ Partial Public Class MaskSettings
             End If
 
             If SELECTiShadowMapResolution = 2048 = True Then
-                SettingsShadowSoftActorsCheckBox.CheckState = 1
+                SettingsShadowSoftActorsCheckBox.CheckState = CheckState.Checked
                 SettingsShadowSoftTrackBar.Value = 3
                 TrackBarShadowSoft10.Enabled = True
                 TrackBarShadowSoft5.Enabled = True
@@ -578,7 +578,7 @@ Partial Public Class MaskSettings
 
             If (SELECTiCanopyShadowScale = 256) = True Or 0 Or 0 Then
 
-                SettingsShadowSoftTreesCheckBox.CheckState = 0
+                SettingsShadowSoftTreesCheckBox.CheckState = CheckState.Unchecked
             End If
 
 
@@ -586,7 +586,7 @@ Partial Public Class MaskSettings
             ' SettingsShadowSoftTrackBar, so its value wins. For example,
             ' iShadowMapResolution=2048 and iCanopyShadowScale=512 leave the trackbar at 1, not 3.
             If SELECTiCanopyShadowScale = 512 = True Then
-                SettingsShadowSoftTreesCheckBox.CheckState = 1
+                SettingsShadowSoftTreesCheckBox.CheckState = CheckState.Checked
                 SettingsShadowSoftTrackBar.Value = 1
                 TrackBarShadowSoft10.Enabled = True
                 TrackBarShadowSoft5.Enabled = True
@@ -600,7 +600,7 @@ Partial Public Class MaskSettings
             End If
 
             If SELECTiCanopyShadowScale = 1024 = True Then
-                SettingsShadowSoftTreesCheckBox.CheckState = 1
+                SettingsShadowSoftTreesCheckBox.CheckState = CheckState.Checked
                 SettingsShadowSoftTrackBar.Value = 2
                 TrackBarShadowSoft10.Enabled = True
                 TrackBarShadowSoft5.Enabled = True
@@ -614,7 +614,7 @@ Partial Public Class MaskSettings
             End If
 
             If SELECTiCanopyShadowScale = 2048 = True Then
-                SettingsShadowSoftTreesCheckBox.CheckState = 1
+                SettingsShadowSoftTreesCheckBox.CheckState = CheckState.Checked
                 SettingsShadowSoftTrackBar.Value = 3
                 TrackBarShadowSoft10.Enabled = True
                 TrackBarShadowSoft5.Enabled = True
@@ -630,7 +630,7 @@ Partial Public Class MaskSettings
             ' This must run after both the actor and the tree soft-shadow blocks above. The shared
             ' trackbar is switched off and reset to 0 only when neither checkbox was ticked by
             ' them.
-            If SettingsShadowSoftActorsCheckBox.CheckState = 0 And SettingsShadowSoftTreesCheckBox.CheckState = 0 Then
+            If SettingsShadowSoftActorsCheckBox.CheckState = CheckState.Unchecked And SettingsShadowSoftTreesCheckBox.CheckState = CheckState.Unchecked Then
                 TrackBarShadowSoft10.Enabled = False
                 TrackBarShadowSoft5.Enabled = False
                 TrackBarShadowSoft3.Enabled = False
@@ -655,12 +655,12 @@ Partial Public Class MaskSettings
             ' is disabled and cleared here, after the shared trackbar state was already settled
             ' above.
             If SELECTbDoCanopyShadowPass > 0 Then
-                SettingsShadowTreesCheckBox.CheckState = 1
+                SettingsShadowTreesCheckBox.CheckState = CheckState.Checked
                 SettingsShadowSoftTreesCheckBox.Enabled = True
             Else
-                SettingsShadowTreesCheckBox.CheckState = 0
+                SettingsShadowTreesCheckBox.CheckState = CheckState.Unchecked
                 SettingsShadowSoftTreesCheckBox.Enabled = False
-                SettingsShadowSoftTreesCheckBox.CheckState = 0
+                SettingsShadowSoftTreesCheckBox.CheckState = CheckState.Unchecked
             End If
             'SELECT bDoCanopyShadowPass END
 
@@ -672,9 +672,9 @@ Partial Public Class MaskSettings
             SELECTbShadowsOnGrass = SELECTbShadowsOnGrass.Replace("=", "")
 
             If SELECTbShadowsOnGrass > 0 Then
-                SettingsShadowGrassCheckBox.CheckState = 1
+                SettingsShadowGrassCheckBox.CheckState = CheckState.Checked
             Else
-                SettingsShadowGrassCheckBox.CheckState = 0
+                SettingsShadowGrassCheckBox.CheckState = CheckState.Unchecked
             End If
             'SELECT bShadowsOnGrass END
 
@@ -695,18 +695,18 @@ Partial Public Class MaskSettings
             ' counts are zero or negative are the soft-actor, interior and exterior controls all
             ' disabled and cleared.
             If SELECTiActorShadowCountInt <= 0 And SELECTiActorShadowCountExt <= 0 Then
-                SettingsShadowNpcCheckBox.CheckState = 0
+                SettingsShadowNpcCheckBox.CheckState = CheckState.Unchecked
                 SettingsShadowSoftActorsCheckBox.Enabled = False
-                SettingsShadowSoftActorsCheckBox.CheckState = 0
+                SettingsShadowSoftActorsCheckBox.CheckState = CheckState.Unchecked
                 SettingsShadowSoftActorsCheckBox.Enabled = False
-                SettingsShadowInCheckBox.CheckState = 0
+                SettingsShadowInCheckBox.CheckState = CheckState.Unchecked
                 SettingsShadowInCheckBox.Enabled = False
                 SettingsShadowInTrackBar.Enabled = False
-                SettingsShadowExCheckBox.CheckState = 0
+                SettingsShadowExCheckBox.CheckState = CheckState.Unchecked
                 SettingsShadowExCheckBox.Enabled = False
                 SettingsShadowExTrackBar.Enabled = False
             Else
-                SettingsShadowNpcCheckBox.CheckState = 1
+                SettingsShadowNpcCheckBox.CheckState = CheckState.Checked
                 SettingsShadowSoftActorsCheckBox.Enabled = True
                 SettingsShadowSoftActorsCheckBox.Enabled = True
                 SettingsShadowInCheckBox.Enabled = True
@@ -716,7 +716,7 @@ Partial Public Class MaskSettings
                 ' with Ext=4 leaves the interior trackbar off and sets the exterior one to 3.
                 If SELECTiActorShadowCountInt > 0 Then
 
-                    SettingsShadowInCheckBox.CheckState = 1
+                    SettingsShadowInCheckBox.CheckState = CheckState.Checked
                     SettingsShadowInTrackBar.Enabled = True
 
                     ' A shadow count n maps to trackbar value n - 1, so a count of 3 gives the
@@ -745,14 +745,14 @@ Partial Public Class MaskSettings
                             SettingsShadowInTrackBar.Value = 9
                     End Select
                 Else
-                    SettingsShadowInCheckBox.CheckState = 0
+                    SettingsShadowInCheckBox.CheckState = CheckState.Unchecked
                     SettingsShadowInTrackBar.Enabled = False
                 End If
 
 
                 If SELECTiActorShadowCountExt > 0 Then
 
-                    SettingsShadowExCheckBox.CheckState = 1
+                    SettingsShadowExCheckBox.CheckState = CheckState.Checked
                     SettingsShadowExTrackBar.Enabled = True
 
                     ' This uses the same mapping as the interior count: exterior count n gives
@@ -780,7 +780,7 @@ Partial Public Class MaskSettings
                             SettingsShadowExTrackBar.Value = 9
                     End Select
                 Else
-                    SettingsShadowExCheckBox.CheckState = 0
+                    SettingsShadowExCheckBox.CheckState = CheckState.Unchecked
                     SettingsShadowExTrackBar.Enabled = False
                 End If
 
