@@ -1,6 +1,6 @@
 Imports NehrimLauncher
 
-''' <summary>J4 and J5: the update and the add-on content, downloaded from the server stand-in.</summary>
+''' <summary>The update and the add-on content, downloaded from the server stand-in.</summary>
 Public Class DownloadTests
 
     Private Const Update As String = "NehrimLauncherData/update/NehrimUpdate_1.0.1_EN.exe"

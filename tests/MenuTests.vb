@@ -1,6 +1,6 @@
 Imports NehrimLauncher
 
-''' <summary>J17 to J22: data files, starting the game, uninstall, read me and changelog, web links, window.</summary>
+''' <summary>Data files, starting the game, uninstall, read me and changelog, web links, window.</summary>
 Public Class MenuTests
 
     Private ReadOnly Game As New GameFolder()

@@ -1,6 +1,6 @@
 Imports NehrimLauncher
 
-''' <summary>J8: the mod designer, opened from the mods panel's "Propose your modification".</summary>
+''' <summary>The mod designer, opened from the mods panel's "Propose your modification".</summary>
 Public Class ModDesignerTests
 
     Private ReadOnly Game As New GameFolder()

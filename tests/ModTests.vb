@@ -1,6 +1,6 @@
 Imports NehrimLauncher
 
-''' <summary>J7: the mods panel, fed by the server stand-in's mods.txt.</summary>
+''' <summary>The mods panel, fed by the server stand-in's mods.txt.</summary>
 Public Class ModTests
 
     Private Shared Function ModsPanel(ByVal Game As GameFolder, Optional ByVal Loaded As Func(Of MaskMods, Boolean) = Nothing) As MaskMods

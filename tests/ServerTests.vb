@@ -1,6 +1,6 @@
 Imports NehrimLauncher
 
-''' <summary>J2, J3 and J6: the online start against the download-server stand-in.</summary>
+''' <summary>The online start against the download-server stand-in.</summary>
 Public Class ServerTests
 
     Private Shared Function Texts(ByVal Main As frmMain) As String()

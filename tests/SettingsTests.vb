@@ -1,6 +1,6 @@
 Imports NehrimLauncher
 
-''' <summary>J10 to J16: the settings panel and the game's Oblivion.ini.</summary>
+''' <summary>The settings panel and the game's Oblivion.ini.</summary>
 Public Class SettingsTests
 
     Private ReadOnly Game As New GameFolder()

@@ -1,6 +1,6 @@
 Imports NehrimLauncher
 
-''' <summary>J1: the launcher started in a game folder.</summary>
+''' <summary>The launcher started in a game folder.</summary>
 Public Class StartTests
 
     <Fact>

@@ -1,6 +1,6 @@
 Imports NehrimLauncher
 
-''' <summary>J9: the videos panel and its player (the Flash player stand-in shows the address it plays).</summary>
+''' <summary>The videos panel and its player (the Flash player stand-in shows the address it plays).</summary>
 Public Class VideoTests
 
     <Fact>
